@@ -1,0 +1,4 @@
+Partial Class PRP01
+    Inherits System.Windows.Forms.Form
+
+End Class
