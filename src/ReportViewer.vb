@@ -14,6 +14,7 @@ Public Class ReportViewer
 
 #Region " Parameter Function "
     Public Function InitParameterTable(ByVal ReportID As String) As DataTable
+        HiddenValueList.Clear() ' the hidden rows below refill it, also when CLEAR calls this again
         Dim myDataSet As New DataSet()
         Dim reader As TextReader = New StringReader(My.Resources.ReportParameterList)
         Dim xmlFile As XmlReader = New XmlTextReader(reader)

@@ -1,0 +1,19 @@
+''' <summary>
+''' Typed wrapper over the embedded PER05_Report.rpt, as the PER05 screen creates it.
+''' </summary>
+Public Class PER05_Report
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "PER05_Report.rpt"
+        End Get
+        Set(ByVal Value As String)
+            ' do nothing
+        End Set
+    End Property
+End Class

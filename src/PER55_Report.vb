@@ -1,0 +1,19 @@
+''' <summary>
+''' Typed wrapper over the embedded PER55_Report.rpt, as the PER55 screen creates it.
+''' </summary>
+Public Class PER55_Report
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "PER55_Report.rpt"
+        End Get
+        Set(ByVal Value As String)
+            ' do nothing
+        End Set
+    End Property
+End Class

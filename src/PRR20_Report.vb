@@ -1,0 +1,19 @@
+''' <summary>
+''' Typed wrapper over the embedded PRR20_Report.rpt, as the PRR20 screen creates it.
+''' </summary>
+Public Class PRR20_Report
+    Inherits CrystalDecisions.CrystalReports.Engine.ReportClass
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Overrides Property ResourceName() As String
+        Get
+            Return "PRR20_Report.rpt"
+        End Get
+        Set(ByVal Value As String)
+            ' do nothing
+        End Set
+    End Property
+End Class
