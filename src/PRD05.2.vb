@@ -285,10 +285,10 @@ Partial Public Class PRD05
         ' control.
         sqlconn.ConnectionString = GetSqlConnString()
         TbxPCODE.PopUpTextBox.BackColor = Color.Azure
-        InitSSOSearch(TbxYEAR.Text.Trim)
         ' Clear before the year is set, so the form starts empty with Save disabled.
         ClearControl()
         TbxYEAR.Text = Date.Now.Year.ToString
+        InitSSOSearch(TbxYEAR.Text.Trim)
 
     End Sub
 
