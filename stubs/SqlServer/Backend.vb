@@ -135,6 +135,7 @@ Class Backend
         End If
         If w1 = "create" OrElse w1 = "drop" OrElse w1 = "alter" Then SyncLock KindsCache : KindsCache.Remove(Database) : End SyncLock
         Exec(w, pg, ctx, args, names, doneToken, w1)
+        If first.StartsWith("create table") Then Procedures.RememberNames(Me, tsql)
     End Sub
 
     Private Sub Exec(w As TdsWriter, pg As String, ctx As RewriteContext, args As Dictionary(Of String, PgArg),
@@ -215,6 +216,18 @@ Class Backend
                 kinds(i) = If(vals.Any(Function(x) Text(x).Length > 4000), Col.TextMax, Col.Text)
             End If
         Next
+        Dim colNames = Enumerable.Range(0, n).Select(Function(i) rd.GetName(i)).ToArray()
+        rd.Close()
+        For i = 0 To n - 1
+            Dim spelled As String = Nothing
+            If colNames(i) = "?column?" Then
+                colNames(i) = ""
+            ElseIf names IsNot Nothing AndAlso names.TryGetValue(colNames(i), spelled) Then
+                colNames(i) = spelled
+            Else
+                colNames(i) = Procedures.Spelling(Me, colNames(i))
+            End If
+        Next
         ' COLMETADATA
         w.U8(&H81) : w.U16(n)
         For i = 0 To n - 1
@@ -230,10 +243,7 @@ Class Backend
                 Case Col.Text : w.U8(&HE7) : w.U16(8000) : w.Raw(TdsWriter.Collation)
                 Case Col.TextMax : w.U8(&HE7) : w.U16(&HFFFF) : w.Raw(TdsWriter.Collation)
             End Select
-            Dim name = rd.GetName(i)
-            Dim spelled As String = Nothing
-            If name = "?column?" Then name = "" Else If names IsNot Nothing AndAlso names.TryGetValue(name, spelled) Then name = spelled
-            w.BVarChar(name)
+            w.BVarChar(colNames(i))
         Next
         ' ROWs
         For Each r In rows

@@ -76,6 +76,43 @@ Module Procedures
         Return p
     End Function
 
+    Private Const NameTable = "sqlserver_standin_names"
+    Private ReadOnly Spellings As New Dictionary(Of String, Dictionary(Of String, String))
+
+    ''' <summary>Keeps the spelling of the names in a CREATE TABLE, for columns that a query does not spell (SELECT *).</summary>
+    Sub RememberNames(b As Backend, source As String)
+        Dim names = Rewriter.Names(source)
+        Using cmd As New NpgsqlCommand("CREATE TABLE IF NOT EXISTS " & NameTable & " (lname varchar(128) PRIMARY KEY, name varchar(128) NOT NULL);" &
+                                       "INSERT INTO " & NameTable & " SELECT * FROM unnest(@l, @n) ON CONFLICT (lname) DO UPDATE SET name = excluded.name", b.Conn, b.Tx)
+            cmd.Parameters.AddWithValue("l", names.Keys.Select(Function(k) k.ToLowerInvariant()).ToArray())
+            cmd.Parameters.AddWithValue("n", names.Values.ToArray())
+            cmd.ExecuteNonQuery()
+        End Using
+        SyncLock Spellings : Spellings.Remove(b.Database) : End SyncLock
+    End Sub
+
+    ''' <summary>The declared spelling of a column name, or the name as PostgreSQL gives it.</summary>
+    Function Spelling(b As Backend, name As String) As String
+        Dim d As Dictionary(Of String, String) = Nothing
+        SyncLock Spellings
+            Spellings.TryGetValue(b.Database, d)
+        End SyncLock
+        If d Is Nothing Then
+            d = New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            Using cmd As New NpgsqlCommand("SELECT CASE WHEN to_regclass('" & NameTable & "') IS NULL THEN NULL ELSE 1 END", b.Conn, b.Tx)
+                If Not TypeOf cmd.ExecuteScalar() Is DBNull Then
+                    cmd.CommandText = "SELECT lname, name FROM " & NameTable
+                    Using rd = cmd.ExecuteReader()
+                        While rd.Read() : d(rd.GetString(0)) = rd.GetString(1) : End While
+                    End Using
+                End If
+            End Using
+            SyncLock Spellings : Spellings(b.Database) = d : End SyncLock
+        End If
+        Dim s As String = Nothing
+        Return If(d.TryGetValue(name, s), s, name)
+    End Function
+
     Private Function Key(b As Backend, name As String) As String
         Return b.Database & "|" & name
     End Function
