@@ -8,26 +8,27 @@ SCHEMA="${1:-$HERE/../../src/Schema.sql}"
 PORT="${SQLSTANDIN_PORT:-1433}"
 LOG="${SQLSTANDIN_LOG:-/tmp/sqlserver-standin.log}"
 PGBIN=/usr/lib/postgresql/15/bin
+export PGPORT="${PGPORT:-5432}"
 EXE="$HERE/bin/Debug/SqlServerStandIn.exe"
 
 as_postgres() { if [ "$(id -u)" = 0 ]; then su postgres -s /bin/bash -c "$*"; else bash -c "$*"; fi; }
 
-# 1. PostgreSQL on 127.0.0.1:5432
-if ! as_postgres "psql -h 127.0.0.1 -p 5432 -U postgres -Atc 'select 1' >/dev/null 2>&1" && \
-   ! as_postgres "psql -p 5432 -Atc 'select 1' >/dev/null 2>&1"; then
+# 1. PostgreSQL on 127.0.0.1:$PGPORT (the Debian cluster, else a cluster of our own)
+if ! as_postgres "psql -h 127.0.0.1 -p $PGPORT -U postgres -Atc 'select 1' >/dev/null 2>&1" && \
+   ! as_postgres "psql -p $PGPORT -Atc 'select 1' >/dev/null 2>&1"; then
   if pg_lsclusters -h 2>/dev/null | grep -q '^15 *main'; then
     pg_ctlcluster 15 main start
   else
-    DATA=/var/tmp/renvalin-pg
+    DATA=${PGDATA_STANDIN:-/var/tmp/renvalin-pg}
     if [ ! -f "$DATA/PG_VERSION" ]; then
       mkdir -p "$DATA" && chown postgres "$DATA"
       as_postgres "$PGBIN/initdb -D $DATA -U postgres --auth-local=trust --auth-host=scram-sha-256 -E UTF8 >/dev/null"
     fi
-    as_postgres "$PGBIN/pg_ctl -D $DATA -l $DATA/log -o '-k /tmp -h 127.0.0.1' -w start >/dev/null"
+    as_postgres "$PGBIN/pg_ctl -D $DATA -l $DATA/log -o '-k /tmp -h 127.0.0.1 -p $PGPORT' -w start >/dev/null"
   fi
-  for i in $(seq 30); do as_postgres "psql -p 5432 -h /var/run/postgresql -Atc 'select 1' >/dev/null 2>&1 || psql -p 5432 -h /tmp -Atc 'select 1' >/dev/null 2>&1" && break; sleep 1; done
+  for i in $(seq 30); do as_postgres "psql -p $PGPORT -h /var/run/postgresql -Atc 'select 1' >/dev/null 2>&1 || psql -p $PGPORT -h /tmp -Atc 'select 1' >/dev/null 2>&1" && break; sleep 1; done
 fi
-PSQL="psql -p 5432 -v ON_ERROR_STOP=1 -Atq"
+PSQL="psql -p $PGPORT -v ON_ERROR_STOP=1 -Atq"
 as_postgres "$PSQL -c 'select 1' >/dev/null 2>&1" || PSQL="$PSQL -h /tmp"
 
 # 2. Login role and database (RENVALIN folds to renvalin)
