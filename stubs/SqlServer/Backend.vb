@@ -21,6 +21,8 @@ Class Backend
     Public ReadOnly Conn As NpgsqlConnection
     Public Tx As NpgsqlTransaction
     Public ReadOnly Database As String
+    ''' <summary>The message of the last failed request (used by --load).</summary>
+    Public LastError As String
 
     Sub New(user As String, password As String, database As String)
         Me.Database = database.ToLowerInvariant()
@@ -94,7 +96,8 @@ Class Backend
                 End If
             Catch
             End Try
-            w.Error(50000, 16, MessageOf(ex))
+            LastError = MessageOf(ex)
+            w.Error(50000, 16, LastError)
             w.Done(doneToken, TdsWriter.DoneError, 0, 0)
             Return False
         End Try
@@ -358,7 +361,8 @@ Class Backend
         Dim decl = If(values.Count > 1, Text(values(1).Value), "")
         Dim ctx As New RewriteContext()
         Dim args As New Dictionary(Of String, PgArg)(StringComparer.OrdinalIgnoreCase)
-        Dim declared = Rewriter.SplitTop(Rewriter.Tokenize(decl), 0, Rewriter.Tokenize(decl).Count)
+        Dim declTokens = Rewriter.Tokenize(decl)
+        Dim declared = Rewriter.SplitTop(declTokens, 0, declTokens.Count)
         Dim k = 0
         For Each d In declared
             Dim words = d.Where(Function(x) x.Kind = TK.Word).ToList()

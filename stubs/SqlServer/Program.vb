@@ -32,10 +32,10 @@ Module Program
         Using db As New Backend(user, password, database)
             For Each b In batches
                 If b.Trim() = "" Then Continue For
-                Dim w As New TdsWriter()
-                db.RunBatch(w, b)
+                db.LastError = Nothing
+                db.RunBatch(New TdsWriter(), b)
                 ran += 1
-                Dim err = ErrorText(w.Finish())
+                Dim err = db.LastError
                 If err IsNot Nothing Then
                     failed += 1
                     Console.Error.WriteLine("batch " & ran & " failed: " & err & vbLf & "  " & b.Trim().Split(ChrW(10))(0))
@@ -46,17 +46,4 @@ Module Program
         Return If(failed = 0, 0, 1)
     End Function
 
-    ''' <summary>The message of the first ERROR token in a response, if any.</summary>
-    Private Function ErrorText(tokens As Byte()) As String
-        Dim i = Array.IndexOf(tokens, CByte(&HAA))
-        While i >= 0
-            ' an ERROR token written by TdsWriter.Error: AA len(2) number(4) state class msglen(2) msg
-            If i + 11 <= tokens.Length Then
-                Dim n = BitConverter.ToUInt16(tokens, i + 9)
-                If i + 11 + n * 2 <= tokens.Length AndAlso BitConverter.ToInt32(tokens, i + 3) = 50000 Then Return Encoding.Unicode.GetString(tokens, i + 11, n * 2)
-            End If
-            i = Array.IndexOf(tokens, CByte(&HAA), i + 1)
-        End While
-        Return Nothing
-    End Function
 End Module
