@@ -58,11 +58,39 @@ Namespace DevExpress.XtraEditors
         End Property
     End Class
 
+    ''' <summary>A push button. It draws its caption itself, unclipped: Mono's button leaves out a caption
+    ''' whose font (Thai falls back to a tall one) is higher than the button's inner area.</summary>
     Public Class SimpleButton
         Inherits Button
 
         Private ReadOnly mAppearance As New AppearanceObject()
         Private mButtonStyle As BorderStyles
+        Private mText As String = ""
+
+        Public Overrides Property Text As String
+            Get
+                Return mText
+            End Get
+            Set(ByVal value As String)
+                mText = If(value, "")
+                MyBase.Text = ""
+                Invalidate()
+            End Set
+        End Property
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If mText = "" Then Return
+            Using format As New StringFormat()
+                format.Alignment = StringAlignment.Center
+                format.LineAlignment = StringAlignment.Center
+                format.FormatFlags = StringFormatFlags.NoWrap Or StringFormatFlags.NoClip
+                format.HotkeyPrefix = Drawing.Text.HotkeyPrefix.Hide
+                Using brush As New SolidBrush(If(Enabled, ForeColor, SystemColors.GrayText))
+                    e.Graphics.DrawString(mText, Font, brush, New RectangleF(0, 0, ClientSize.Width, ClientSize.Height), format)
+                End Using
+            End Using
+        End Sub
 
         Public ReadOnly Property Appearance As AppearanceObject
             Get
@@ -173,13 +201,49 @@ Namespace DevExpress.XtraEditors
         Public Event Popup As EventHandler
 
         Public Sub New()
-            mButton.Dock = DockStyle.Right
-            mButton.Width = 18
             mButton.Text = "..."
             mButton.TabStop = False
             mButton.Cursor = Cursors.Default
             AddHandler mButton.Click, AddressOf OnButtonClick
-            Controls.Add(mButton)
+        End Sub
+
+        ''' <summary>The drop button sits over the right end of the box, in the box's parent
+        ''' (Mono does not draw a button placed inside a text box).</summary>
+        Private Sub PlaceButton()
+            If mButton.Parent IsNot Parent Then
+                If mButton.Parent IsNot Nothing Then mButton.Parent.Controls.Remove(mButton)
+                If Parent IsNot Nothing Then Parent.Controls.Add(mButton)
+            End If
+            If Parent Is Nothing Then Return
+            mButton.SetBounds(Right - Height, Top, Height, Height)
+            mButton.Visible = Visible
+            mButton.Enabled = Enabled
+            mButton.BringToFront()
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(ByVal e As EventArgs)
+            MyBase.OnParentChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnLocationChanged(ByVal e As EventArgs)
+            MyBase.OnLocationChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnSizeChanged(ByVal e As EventArgs)
+            MyBase.OnSizeChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnVisibleChanged(ByVal e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            PlaceButton()
+        End Sub
+
+        Protected Overrides Sub OnEnabledChanged(ByVal e As EventArgs)
+            MyBase.OnEnabledChanged(e)
+            PlaceButton()
         End Sub
 
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
@@ -266,6 +330,7 @@ Namespace DevExpress.XtraEditors
 
         Protected Overrides Sub Dispose(ByVal disposing As Boolean)
             If disposing AndAlso mPopupForm IsNot Nothing Then mPopupForm.Dispose()
+            If disposing Then mButton.Dispose()
             MyBase.Dispose(disposing)
         End Sub
     End Class
@@ -369,8 +434,12 @@ Namespace DevExpress.XtraEditors
                 For Each c As LookUpColumnInfo In mProperties.Columns
                     If c.Visible Then columns.Add(c)
                 Next
+                Dim format As New StringFormat(StringFormatFlags.NoWrap)
+                format.LineAlignment = StringAlignment.Center
+                format.Trimming = StringTrimming.EllipsisCharacter
+                Dim brush As New SolidBrush(color)
                 If columns.Count = 0 OrElse rows Is Nothing OrElse e.Index >= rows.Count Then
-                    TextRenderer.DrawText(e.Graphics, CStr(Items(e.Index)), e.Font, e.Bounds, color, TextFormatFlags.Left Or TextFormatFlags.VerticalCenter)
+                    e.Graphics.DrawString(CStr(Items(e.Index)), e.Font, brush, e.Bounds, format)
                 Else
                     Dim total As Integer = 0
                     For Each c As LookUpColumnInfo In columns
@@ -380,11 +449,12 @@ Namespace DevExpress.XtraEditors
                     For Each c As LookUpColumnInfo In columns
                         Dim w As Integer = CInt(e.Bounds.Width * Math.Max(c.Width, 1) / total)
                         Dim cell As New Rectangle(x, e.Bounds.Top, w, e.Bounds.Height)
-                        TextRenderer.DrawText(e.Graphics, AsText(FieldValue(rows(e.Index), c.FieldName)), e.Font, cell, color,
-                                              TextFormatFlags.Left Or TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+                        e.Graphics.DrawString(AsText(FieldValue(rows(e.Index), c.FieldName)), e.Font, brush, cell, format)
                         x += w
                     Next
                 End If
+                brush.Dispose()
+                format.Dispose()
             End If
             e.DrawFocusRectangle()
             MyBase.OnDrawItem(e)

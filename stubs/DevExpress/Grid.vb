@@ -36,6 +36,22 @@ Namespace DevExpress.XtraGrid
             AllowUserToResizeRows = False
             MultiSelect = False
             BackgroundColor = SystemColors.Window
+            FitRowsToText()
+        End Sub
+
+        ''' <summary>Rows and headers as high as a line of Thai text: Mono leaves a cell blank when the
+        ''' line does not fit its height.</summary>
+        Private Sub FitRowsToText()
+            Using bmp As New Bitmap(1, 1), g As Graphics = Graphics.FromImage(bmp)
+                Dim h As Integer = CInt(Math.Ceiling(g.MeasureString("บัญชีกิ่งปี", Font).Height)) + 6
+                RowTemplate.Height = Math.Max(RowTemplate.Height, h)
+                ColumnHeadersHeight = Math.Max(ColumnHeadersHeight, h)
+            End Using
+        End Sub
+
+        Protected Overrides Sub OnFontChanged(ByVal e As EventArgs)
+            MyBase.OnFontChanged(e)
+            FitRowsToText()
         End Sub
 
         Public Property MainView As BaseView
@@ -158,6 +174,39 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Sub OnClick(ByVal e As EventArgs)
             MyBase.OnClick(e)
             If View IsNot Nothing Then View.RaiseClick()
+        End Sub
+
+        ''' <summary>Look-up columns show the DisplayMember text of the row whose ValueMember is the cell's value.</summary>
+        Protected Overrides Sub OnCellFormatting(ByVal e As DataGridViewCellFormattingEventArgs)
+            MyBase.OnCellFormatting(e)
+            If e.ColumnIndex < 0 OrElse e.ColumnIndex >= Columns.Count OrElse e.FormattingApplied Then Return
+            Dim spec As GridColumn = TryCast(Columns(e.ColumnIndex).Tag, GridColumn)
+            Dim lookup As RepositoryItemLookUpEdit = If(spec Is Nothing, Nothing, TryCast(spec.ColumnEdit, RepositoryItemLookUpEdit))
+            If lookup Is Nothing Then Return
+            Dim i As Integer = lookup.IndexOfValue(e.Value)
+            If i < 0 Then Return
+            e.Value = lookup.DisplayText(lookup.ItemRows()(i))
+            e.FormattingApplied = True
+        End Sub
+
+        ''' <summary>A look-up cell stores the ValueMember value of the row picked by its text (Mono's
+        ''' combo cell hands back the shown text).</summary>
+        Protected Overrides Sub OnCellValueChanged(ByVal e As DataGridViewCellEventArgs)
+            MyBase.OnCellValueChanged(e)
+            If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse e.ColumnIndex >= Columns.Count Then Return
+            Dim spec As GridColumn = TryCast(Columns(e.ColumnIndex).Tag, GridColumn)
+            Dim lookup As RepositoryItemLookUpEdit = If(spec Is Nothing, Nothing, TryCast(spec.ColumnEdit, RepositoryItemLookUpEdit))
+            Dim items As IList = If(lookup Is Nothing, Nothing, lookup.ItemRows())
+            If items Is Nothing Then Return
+            Dim cell As DataGridViewCell = Rows(e.RowIndex).Cells(e.ColumnIndex)
+            If lookup.IndexOfValue(cell.Value) >= 0 Then Return
+            Dim text As String = AsText(cell.Value)
+            For Each row As Object In items
+                If text <> "" AndAlso lookup.DisplayText(row) = text Then
+                    cell.Value = FieldValue(row, If(lookup.ValueMember <> "", lookup.ValueMember, lookup.DisplayMember))
+                    Return
+                End If
+            Next
         End Sub
 
         ''' <summary>Masked text columns: a typed text that does not fit the mask is put back.</summary>
