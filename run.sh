@@ -3,7 +3,7 @@
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build src/RenvaLin.vbproj -nologo -v q -clp:ErrorsOnly
-bash stubs/SqlServer/start.sh src/Schema.sql
+bash stubs/SqlServer/start.sh
 cd src/bin/Debug
 if [ -z "${DISPLAY:-}" ]; then exec env MONO_IOMAP=all xvfb-run -a mono RenvaLin.exe; fi
 exec env MONO_IOMAP=all mono RenvaLin.exe

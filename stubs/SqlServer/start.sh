@@ -1,7 +1,7 @@
 #!/bin/bash
 # Starts the SQL Server stand-in (not SQL Server): PostgreSQL, the database RENVALIN with its login,
 # the stand-in on 127.0.0.1:1433, and loads the schema through the stand-in's T-SQL rewriting.
-# Usage: start.sh [schema.sql]   (default ../../src/Schema.sql; skipped when missing)
+# Usage: start.sh [schema.sql]   loads the given schema; without one, ../../src/Schema.sql only into a new database
 set -e
 HERE="$(cd "$(dirname "$0")" && pwd)"
 SCHEMA="${1:-$HERE/../../src/Schema.sql}"
@@ -33,6 +33,7 @@ as_postgres "$PSQL -c 'select 1' >/dev/null 2>&1" || PSQL="$PSQL -h /tmp"
 
 # 2. Login role and database (RENVALIN folds to renvalin)
 as_postgres "$PSQL -c \"DO \\\$\\\$ BEGIN IF NOT EXISTS (SELECT 1 FROM pg_roles WHERE rolname = 'renvalin') THEN CREATE ROLE renvalin LOGIN PASSWORD 'renvalin'; END IF; END \\\$\\\$;\""
+as_postgres "$PSQL -c \"SELECT 1 FROM pg_database WHERE datname = 'renvalin'\"" | grep -q 1 && [ -z "${1:-}" ] && SCHEMA=
 as_postgres "$PSQL -c \"SELECT 1 FROM pg_database WHERE datname = 'renvalin'\"" | grep -q 1 || \
   as_postgres "$PSQL -c 'CREATE DATABASE renvalin OWNER renvalin ENCODING UTF8 TEMPLATE template0'"
 
@@ -50,7 +51,9 @@ if ! listening; then
 fi
 
 # 5. Load the schema through the stand-in's rewriting
-if [ -f "$SCHEMA" ]; then
+if [ -z "$SCHEMA" ]; then
+  :
+elif [ -f "$SCHEMA" ]; then
   mono "$EXE" --load "$SCHEMA"
 else
   echo "schema $SCHEMA not found; skipped" >&2
