@@ -7,7 +7,7 @@ dotnet build tests/RenvaLin.Tests.vbproj -nologo -v q -clp:ErrorsOnly || exit 1
 if [ -f stubs/SqlServer/start.sh ]; then bash stubs/SqlServer/start.sh src/Schema.sql || exit 1; fi
 out=$(mktemp -d)
 MONO_IOMAP=all xvfb-run -a mono "$(cat tests/bin/Debug/runner.path)" tests/bin/Debug/RenvaLin.Tests.dll \
-  -noshadow -noappdomain -xml "$out/results.xml" "$@"
+  -noshadow -noappdomain -parallel none -xml "$out/results.xml" "$@"
 rc=$?
 [ -f "$out/results.xml" ] || { echo "0 passed, 1 failed"; exit 1; }
 python3 - "$out/results.xml" <<'PY'

@@ -31,11 +31,12 @@ fi
 PSQL="psql -p $PGPORT -v ON_ERROR_STOP=1 -Atq"
 as_postgres "$PSQL -c 'select 1' >/dev/null 2>&1" || PSQL="$PSQL -h /tmp"
 
-# 2. Login role and database (RENVALIN folds to renvalin)
+# 2. Login role and database (RENVALIN folds to renvalin; RENVALIN_DB names another, e.g. for a test run of its own)
+DB=$(echo "${RENVALIN_DB:-renvalin}" | tr A-Z a-z)
 as_postgres "$PSQL -c \"DO \\\$\\\$ BEGIN IF NOT EXISTS (SELECT 1 FROM pg_roles WHERE rolname = 'renvalin') THEN CREATE ROLE renvalin LOGIN PASSWORD 'renvalin'; END IF; END \\\$\\\$;\""
-as_postgres "$PSQL -c \"SELECT 1 FROM pg_database WHERE datname = 'renvalin'\"" | grep -q 1 && [ -z "${1:-}" ] && SCHEMA=
-as_postgres "$PSQL -c \"SELECT 1 FROM pg_database WHERE datname = 'renvalin'\"" | grep -q 1 || \
-  as_postgres "$PSQL -c 'CREATE DATABASE renvalin OWNER renvalin ENCODING UTF8 TEMPLATE template0'"
+as_postgres "$PSQL -c \"SELECT 1 FROM pg_database WHERE datname = '$DB'\"" | grep -q 1 && [ -z "${1:-}" ] && SCHEMA=
+as_postgres "$PSQL -c \"SELECT 1 FROM pg_database WHERE datname = '$DB'\"" | grep -q 1 || \
+  as_postgres "$PSQL -c 'CREATE DATABASE $DB OWNER renvalin ENCODING UTF8 TEMPLATE template0'"
 
 # 3. Build the stand-in if needed
 if [ ! -f "$EXE" ] || [ -n "$(find "$HERE" -maxdepth 1 \( -name '*.vb' -o -name '*.vbproj' \) -newer "$EXE")" ]; then
@@ -54,7 +55,7 @@ fi
 if [ -z "$SCHEMA" ]; then
   :
 elif [ -f "$SCHEMA" ]; then
-  mono "$EXE" --load "$SCHEMA"
+  mono "$EXE" --load "$SCHEMA" "$DB"
 else
   echo "schema $SCHEMA not found; skipped" >&2
 fi
