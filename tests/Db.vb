@@ -1,17 +1,18 @@
 ''' <summary>
 ''' The tests' way into the program: a login through the program's own LoginForm against the SQL Server
-''' stand-in (RENVALIN_DB picks another database for a test run of its own), and plain SQL to set up
+''' stand-in (RENVALIN_SERVER / RENVALIN_DB pick another server or database for a test run of its own), and plain SQL to set up
 ''' rows and read back what a screen wrote.
 ''' </summary>
 Public Module Db
     Public ReadOnly Database As String = If(Environment.GetEnvironmentVariable("RENVALIN_DB"), "RENVALIN")
+    Public ReadOnly Server As String = If(Environment.GetEnvironmentVariable("RENVALIN_SERVER"), "127.0.0.1")
 
     ''' <summary>Logs in through LoginForm as renvalin, as a user does at the program's start.</summary>
     Public Sub Login()
         If ConnectionStr <> "" Then Return
         Using f As New LoginForm, d As New Dialogs
             f.Show()
-            f.TbxServer.Text = "127.0.0.1"
+            f.TbxServer.Text = Server
             f.TbxDatabase.Text = Database
             f.TbxUser.Text = "renvalin"
             f.TbxPassword.Text = "renvalin"

@@ -7,7 +7,7 @@ Public Class StartTests
         Db.Login()
         Assert.Equal("renvalin", LoginUser)
         Assert.Equal(Db.Database, CFDatabase)
-        Assert.Equal("127.0.0.1 / " & Db.Database, Global.RenvaLin.My.MyProject.Forms.MainMenu.LblCurrentConnection.Text)
+        Assert.Equal(Db.Server & " / " & Db.Database, Global.RenvaLin.My.MyProject.Forms.MainMenu.LblCurrentConnection.Text)
         Assert.Equal(1, CInt(Db.Scalar("select count(*) from CS_MASTER")))
     End Sub
 
@@ -15,7 +15,7 @@ Public Class StartTests
     Public Sub WrongPasswordShowsTheServersMessageAndStaysOpen()
         Using f As New LoginForm, d As New Dialogs
             f.Show()
-            f.TbxServer.Text = "127.0.0.1"
+            f.TbxServer.Text = Db.Server
             f.TbxDatabase.Text = Db.Database
             f.TbxUser.Text = "renvalin"
             f.TbxPassword.Text = "wrong"
