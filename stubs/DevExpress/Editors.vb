@@ -194,7 +194,7 @@ Namespace DevExpress.XtraEditors
     Public Class PopupContainerEdit
         Inherits TextEdit
 
-        Private ReadOnly mButton As New Button()
+        Private ReadOnly mButton As New SimpleButton()
         Private mPopupForm As Form
         Private mPopupSize As Size
 

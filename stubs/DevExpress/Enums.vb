@@ -20,7 +20,6 @@ End Namespace
 Namespace DevExpress.Utils
     Public Enum DefaultBoolean
         [True]
-        [False]
         [Default]
     End Enum
 

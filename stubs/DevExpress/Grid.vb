@@ -607,32 +607,32 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Using w As XmlWriter = XmlWriter.Create(fileName, settings)
                 w.WriteStartDocument()
                 w.WriteProcessingInstruction("mso-application", "progid=""Excel.Sheet""")
-                w.WriteStartElement("Workbook", ns)
+                w.WriteStartElement("", "Workbook", ns)
                 w.WriteAttributeString("xmlns", "ss", Nothing, ns)
-                w.WriteStartElement("Styles", ns)
-                w.WriteStartElement("Style", ns)
-                w.WriteAttributeString("ID", ns, "h")
-                w.WriteStartElement("Font", ns)
-                w.WriteAttributeString("Bold", ns, "1")
+                w.WriteStartElement("", "Styles", ns)
+                w.WriteStartElement("", "Style", ns)
+                w.WriteAttributeString("ss", "ID", ns, "h")
+                w.WriteStartElement("", "Font", ns)
+                w.WriteAttributeString("ss", "Bold", ns, "1")
                 w.WriteEndElement()
                 w.WriteEndElement()
                 w.WriteEndElement()
-                w.WriteStartElement("Worksheet", ns)
-                w.WriteAttributeString("Name", ns, If(String.IsNullOrEmpty(Name), "Sheet1", Name))
-                w.WriteStartElement("Table", ns)
+                w.WriteStartElement("", "Worksheet", ns)
+                w.WriteAttributeString("ss", "Name", ns, If(String.IsNullOrEmpty(Name), "Sheet1", Name))
+                w.WriteStartElement("", "Table", ns)
                 For Each c As DataGridViewColumn In cols
-                    w.WriteStartElement("Column", ns)
-                    w.WriteAttributeString("Width", ns, (c.Width * 0.75).ToString("0.##", CultureInfo.InvariantCulture))
+                    w.WriteStartElement("", "Column", ns)
+                    w.WriteAttributeString("ss", "Width", ns, (c.Width * 0.75).ToString("0.##", CultureInfo.InvariantCulture))
                     w.WriteEndElement()
                 Next
-                w.WriteStartElement("Row", ns)
+                w.WriteStartElement("", "Row", ns)
                 For Each c As DataGridViewColumn In cols
                     WriteCell(w, ns, c.HeaderText, "h")
                 Next
                 w.WriteEndElement()
                 For Each r As DataGridViewRow In grid.Rows
                     If r.IsNewRow Then Continue For
-                    w.WriteStartElement("Row", ns)
+                    w.WriteStartElement("", "Row", ns)
                     For Each c As DataGridViewColumn In cols
                         Dim cell As DataGridViewCell = r.Cells(c.Index)
                         Dim value As Object = cell.Value
@@ -652,10 +652,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Private Shared Sub WriteCell(ByVal w As XmlWriter, ByVal ns As String, ByVal text As String, ByVal style As String, Optional ByVal type As String = "String")
-            w.WriteStartElement("Cell", ns)
-            If style IsNot Nothing Then w.WriteAttributeString("StyleID", ns, style)
-            w.WriteStartElement("Data", ns)
-            w.WriteAttributeString("Type", ns, type)
+            w.WriteStartElement("", "Cell", ns)
+            If style IsNot Nothing Then w.WriteAttributeString("ss", "StyleID", ns, style)
+            w.WriteStartElement("", "Data", ns)
+            w.WriteAttributeString("ss", "Type", ns, type)
             w.WriteString(If(text, ""))
             w.WriteEndElement()
             w.WriteEndElement()

@@ -147,30 +147,25 @@ End Namespace
 
 Namespace DevExpress.XtraEditors.Controls
     Public Class EditorButton
-        Friend ReadOnly Kind As ButtonPredefines
         Friend ReadOnly Image As Image
 
         Public Sub New(ByVal kind As ButtonPredefines)
-            Me.Kind = kind
         End Sub
 
         Public Sub New(ByVal kind As ButtonPredefines, ByVal caption As String, ByVal width As Integer, ByVal enabled As Boolean,
                        ByVal visible As Boolean, ByVal isLeft As Boolean, ByVal imageAlignment As HorzAlignment, ByVal image As Image,
                        ByVal shortcut As KeyShortcut, ByVal appearance As SerializableAppearanceObject)
-            Me.Kind = kind
             Me.Image = image
         End Sub
     End Class
 
     Public Class LookUpColumnInfo
         Friend ReadOnly FieldName As String
-        Friend ReadOnly Caption As String
         Friend ReadOnly Width As Integer
         Friend ReadOnly Visible As Boolean = True
 
         Public Sub New(ByVal fieldName As String, ByVal caption As String, ByVal width As Integer)
             Me.FieldName = fieldName
-            Me.Caption = caption
             Me.Width = width
         End Sub
 

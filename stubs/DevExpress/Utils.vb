@@ -45,10 +45,7 @@ Namespace DevExpress.Utils
     End Class
 
     Public Class KeyShortcut
-        Private ReadOnly mKey As Keys
-
         Public Sub New(ByVal key As Keys)
-            mKey = key
         End Sub
     End Class
 
