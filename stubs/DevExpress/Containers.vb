@@ -164,11 +164,18 @@ Namespace DevExpress.XtraEditors
             ApplySplitter()
         End Sub
 
+        ' The panels hold their layout while the designer fills them and get their real size before they let
+        ' it go, so Mono takes their controls' anchors from the designer's sizes, not from a first, smaller panel.
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+            mPanel1.SuspendLayout()
+            mPanel2.SuspendLayout()
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            mSplit.Size = ClientSize
             ApplySplitter()
+            mPanel1.ResumeLayout()
+            mPanel2.ResumeLayout()
         End Sub
     End Class
 End Namespace
