@@ -17,7 +17,19 @@ Namespace CrystalDecisions.Windows.Forms
             _list.Dock = Global.System.Windows.Forms.DockStyle.Fill
             _list.IntegralHeight = False
             _list.HorizontalScrollbar = True
+            ' Lines drawn a little taller than the font, so Mono does not clip the underscores of the names.
+            _list.DrawMode = Global.System.Windows.Forms.DrawMode.OwnerDrawFixed
+            _list.ItemHeight = _list.Font.Height + 4
+            AddHandler _list.DrawItem, AddressOf DrawLine
             Controls.Add(_list)
+        End Sub
+
+        Private Sub DrawLine(ByVal sender As Object, ByVal e As Global.System.Windows.Forms.DrawItemEventArgs)
+            e.DrawBackground()
+            If e.Index < 0 Then Return
+            Using b As New Global.System.Drawing.SolidBrush(e.ForeColor)
+                e.Graphics.DrawString(_list.Items(e.Index).ToString(), e.Font, b, e.Bounds.X, e.Bounds.Y + 1)
+            End Using
         End Sub
 
         Public Property ActiveViewIndex As Integer
