@@ -155,6 +155,8 @@ Partial Public Class PED01
                 ' The caption marks the record as existing. The else branch sets it back to ADD
                 ' when no row matches.
                 Me.BtnSave.Text = "UPDATE"
+                Me.BtnDelete.Text = IIf(Me.CbxCancel.Checked, "RE-USE", "DELETE")
+                Me.BtnDelete.Visible = True
             Else
                 Me.BtnSave.Text = "ADD"
             End If
