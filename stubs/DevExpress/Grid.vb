@@ -222,12 +222,31 @@ Namespace DevExpress.XtraGrid
 
         Protected Overrides Sub OnEditingControlShowing(ByVal e As DataGridViewEditingControlShowingEventArgs)
             MyBase.OnEditingControlShowing(e)
+            Dim list As ComboBox = TryCast(e.Control, ComboBox)
+            If list IsNot Nothing Then
+                list.DrawMode = DrawMode.OwnerDrawFixed
+                RemoveHandler list.DrawItem, AddressOf DrawListItem
+                AddHandler list.DrawItem, AddressOf DrawListItem
+            End If
             Dim box As TextBox = TryCast(e.Control, TextBox)
             If box Is Nothing Then Return
             RemoveHandler box.KeyPress, AddressOf OnEditorKeyPress
             AddHandler box.KeyPress, AddressOf OnEditorKeyPress
             Dim edit As RepositoryItemTextEdit = ColumnTextEdit(CurrentCell.ColumnIndex)
             box.CharacterCasing = If(edit Is Nothing, CharacterCasing.Normal, edit.CharacterCasing)
+        End Sub
+
+        ''' <summary>Draws a look-up cell's drop-down items: Mono's own drawing leaves Thai items blank.</summary>
+        Private Shared Sub DrawListItem(ByVal sender As Object, ByVal e As DrawItemEventArgs)
+            Dim list As ComboBox = CType(sender, ComboBox)
+            e.DrawBackground()
+            If e.Index >= 0 AndAlso e.Index < list.Items.Count Then
+                Dim color As Color = If((e.State And DrawItemState.Selected) <> 0, SystemColors.HighlightText, list.ForeColor)
+                Using brush As New SolidBrush(color), format As New StringFormat(StringFormatFlags.NoWrap)
+                    format.LineAlignment = StringAlignment.Center
+                    e.Graphics.DrawString(list.GetItemText(list.Items(e.Index)), e.Font, brush, e.Bounds, format)
+                End Using
+            End If
         End Sub
 
         Private Sub OnEditorKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
