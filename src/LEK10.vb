@@ -1,11 +1,41 @@
+Imports System.Data.SqlClient
+
 Public Class LEK10
-    Inherits System.Windows.Forms.Form
+    ''' <summary>Copies the year's NEW_SALARY into CS_EMPLOYEE.SALARY wherever one is set. The procedure's ROW_COUNT is the number of rows it wrote.</summary>
+    Private Sub ProcessData()
+        Try
+            sqlconn.Open()
+            Dim cmd As SqlCommand = sqlconn.CreateCommand
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "[LEK10_PROC001]"
+            cmd.Parameters.AddWithValue("@p_YEAR", TbxYEAR.Text.Trim)
+            cmd.Parameters.AddWithValue("@p_USER_ID", LoginUser)
+            Dim count As Object = cmd.ExecuteScalar()
+            MsgBox("ประมวลผลเรียบร้อยแล้ว " & count.ToString & " รายการ")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            sqlconn.Close()
+        End Try
+    End Sub
 
     Private Sub LEK10_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainMenu.NavLEK10.Enabled = True
     End Sub
 
     Private Sub LEK10_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "[LEK10] โอนข้อมูลการขึ้น งด. บุคคล->บช."
+        sqlconn.ConnectionString = GetSqlConnString()
+        TbxYEAR.Text = Date.Now.Year.ToString
+    End Sub
+
+    Private Sub BtnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProcess.Click
+        If TbxYEAR.Text.Trim = "" Then
+            MsgBox("กรุณากรอก ปี ก่อนสั่งประมวลผล")
+            TbxYEAR.Focus()
+            Return
+        End If
+        If MsgBox("โอนเงินเดือนใหม่ของปี " & TbxYEAR.Text.Trim & " เข้าแฟ้มพนักงาน ใช่หรือไม่?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            ProcessData()
+        End If
     End Sub
 End Class
