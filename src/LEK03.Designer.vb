@@ -218,7 +218,7 @@ Partial Class LEK03
         Me.ClientSize = New System.Drawing.Size(760, 275)
         Me.Controls.Add(Me.GroupControl1)
         Me.Name = "LEK03"
-        Me.Text = "LEK03"
+        Me.Text = "[LEK03] กรอก, แก้ไข การขึ้นเงินเดือน"
         CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.GroupControl1.ResumeLayout(False)
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()

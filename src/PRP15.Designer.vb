@@ -166,7 +166,7 @@ Partial Class PRP15
         Me.ClientSize = New System.Drawing.Size(700, 532)
         Me.Controls.Add(Me.GroupControl1)
         Me.Name = "PRP15"
-        Me.Text = "PRP15"
+        Me.Text = "[PRP15] กรอกการขึ้น ง/ด"
         CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()

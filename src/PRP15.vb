@@ -1,6 +1,10 @@
 Imports System.Data.SqlClient
 
 Public Class PRP15
+    ' The year the grid shows: leaving the year box reloads only when it names another year, so that
+    ' entering the grid (which leaves the year box) keeps the edits.
+    Private LoadedYear As String = ""
+
     Private Sub ClearControl()
         DataSet1.Clear()
     End Sub
@@ -17,6 +21,7 @@ Public Class PRP15
             da.SelectCommand.Parameters.AddWithValue("@YEAR", TbxYEAR.Text.Trim)
             DataTable1.Clear()
             da.Fill(DataTable1)
+            LoadedYear = TbxYEAR.Text.Trim
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -76,7 +81,7 @@ Public Class PRP15
     End Sub
 
     Private Sub TbxYEAR_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TbxYEAR.Leave
-        If TbxYEAR.Text.Trim <> "" Then LoadDetail()
+        If TbxYEAR.Text.Trim <> "" AndAlso TbxYEAR.Text.Trim <> LoadedYear Then LoadDetail()
     End Sub
 
     Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
@@ -88,5 +93,6 @@ Public Class PRP15
 
     Private Sub BtnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClear.Click
         ClearControl()
+        LoadedYear = ""
     End Sub
 End Class

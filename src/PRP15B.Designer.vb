@@ -103,7 +103,7 @@ Partial Class PRP15B
         Me.ClientSize = New System.Drawing.Size(420, 400)
         Me.Controls.Add(Me.GroupControl1)
         Me.Name = "PRP15B"
-        Me.Text = "PRP15B"
+        Me.Text = "[PRP15B] แก้ไขตารางเกรด"
         CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GridControl1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataSet1, System.ComponentModel.ISupportInitialize).EndInit()
