@@ -53,10 +53,10 @@ Partial Class LEK10
         Me.PanelControl1.TabIndex = 0
         Me.LabelControl1.Location = New System.Drawing.Point(15, 22)
         Me.LabelControl1.Name = "LabelControl1"
-        Me.LabelControl1.Size = New System.Drawing.Size(120, 16)
+        Me.LabelControl1.Size = New System.Drawing.Size(200, 16)
         Me.LabelControl1.Text = "โอนเงินเดือนใหม่ของปี"
         Me.TbxYEAR.EnterMoveNextControl = True
-        Me.TbxYEAR.Location = New System.Drawing.Point(150, 20)
+        Me.TbxYEAR.Location = New System.Drawing.Point(230, 20)
         Me.TbxYEAR.Name = "TbxYEAR"
         Me.TbxYEAR.Properties.Mask.EditMask = "\d\d\d\d"
         Me.TbxYEAR.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
