@@ -1,0 +1,137 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class PRP03B
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.GroupControl1 = New DevExpress.XtraEditors.GroupControl
+        Me.PanelControl1 = New DevExpress.XtraEditors.PanelControl
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl
+        Me.TbxPAY_DATE = New DevExpress.XtraEditors.TextEdit
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl
+        Me.TbxPAY_TYPE = New DevExpress.XtraEditors.TextEdit
+        Me.BtnProcess = New DevExpress.XtraEditors.SimpleButton
+        Me.sqlconn = New System.Data.SqlClient.SqlConnection
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupControl1.SuspendLayout()
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PanelControl1.SuspendLayout()
+        CType(Me.TbxPAY_DATE.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TbxPAY_TYPE.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'GroupControl1
+        '
+        Me.GroupControl1.AppearanceCaption.Font = New System.Drawing.Font("EucrosiaUPC", 20.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.GroupControl1.AppearanceCaption.Options.UseFont = True
+        Me.GroupControl1.Controls.Add(Me.PanelControl1)
+        Me.GroupControl1.Controls.Add(Me.BtnProcess)
+        Me.GroupControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.GroupControl1.Location = New System.Drawing.Point(0, 0)
+        Me.GroupControl1.Name = "GroupControl1"
+        Me.GroupControl1.Size = New System.Drawing.Size(520, 220)
+        Me.GroupControl1.TabIndex = 0
+        Me.GroupControl1.Text = "[PRP03B] คำนวณภาษี เงินโบนัส เงินรางวัน เงินพิเศษ"
+        '
+        'PanelControl1
+        '
+        Me.PanelControl1.Controls.Add(Me.LabelControl1)
+        Me.PanelControl1.Controls.Add(Me.TbxPAY_DATE)
+        Me.PanelControl1.Controls.Add(Me.LabelControl2)
+        Me.PanelControl1.Controls.Add(Me.TbxPAY_TYPE)
+        Me.PanelControl1.Location = New System.Drawing.Point(5, 43)
+        Me.PanelControl1.Name = "PanelControl1"
+        Me.PanelControl1.Size = New System.Drawing.Size(510, 110)
+        Me.PanelControl1.TabIndex = 1
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Location = New System.Drawing.Point(40, 22)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(120, 16)
+        Me.LabelControl1.TabIndex = 0
+        Me.LabelControl1.Text = "วันที่จ่าย (dd/mm/yyyy)"
+        '
+        'TbxPAY_DATE
+        '
+        Me.TbxPAY_DATE.EnterMoveNextControl = True
+        Me.TbxPAY_DATE.Location = New System.Drawing.Point(200, 20)
+        Me.TbxPAY_DATE.Name = "TbxPAY_DATE"
+        Me.TbxPAY_DATE.Properties.Mask.EditMask = "([012][1-9]|[123]0|31)/(0[1-9]|1[012])/[0-9]{4}"
+        Me.TbxPAY_DATE.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+        Me.TbxPAY_DATE.Properties.Mask.ShowPlaceHolders = False
+        Me.TbxPAY_DATE.Size = New System.Drawing.Size(90, 20)
+        Me.TbxPAY_DATE.TabIndex = 1
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Location = New System.Drawing.Point(40, 62)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(150, 16)
+        Me.LabelControl2.TabIndex = 2
+        Me.LabelControl2.Text = "ประเภท (1 BONUS, 2 เงินรางวัล, 3 เงินพิเศษ)"
+        '
+        'TbxPAY_TYPE
+        '
+        Me.TbxPAY_TYPE.EnterMoveNextControl = True
+        Me.TbxPAY_TYPE.Location = New System.Drawing.Point(300, 60)
+        Me.TbxPAY_TYPE.Name = "TbxPAY_TYPE"
+        Me.TbxPAY_TYPE.Properties.Mask.EditMask = "[1-3]"
+        Me.TbxPAY_TYPE.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.RegEx
+        Me.TbxPAY_TYPE.Size = New System.Drawing.Size(30, 20)
+        Me.TbxPAY_TYPE.TabIndex = 3
+        '
+        'BtnProcess
+        '
+        Me.BtnProcess.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.BtnProcess.Location = New System.Drawing.Point(397, 170)
+        Me.BtnProcess.Name = "BtnProcess"
+        Me.BtnProcess.Size = New System.Drawing.Size(118, 41)
+        Me.BtnProcess.TabIndex = 2
+        Me.BtnProcess.Text = "PROCESS"
+        '
+        'PRP03B
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(520, 220)
+        Me.Controls.Add(Me.GroupControl1)
+        Me.Name = "PRP03B"
+        Me.Text = "[PRP03B] คำนวณภาษี เงินโบนัส เงินรางวัน เงินพิเศษ"
+        CType(Me.GroupControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupControl1.ResumeLayout(False)
+        CType(Me.PanelControl1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.PanelControl1.ResumeLayout(False)
+        Me.PanelControl1.PerformLayout()
+        CType(Me.TbxPAY_DATE.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TbxPAY_TYPE.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents PanelControl1 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TbxPAY_DATE As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents TbxPAY_TYPE As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents BtnProcess As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents sqlconn As System.Data.SqlClient.SqlConnection
+End Class
