@@ -1,11 +1,49 @@
+Imports System.Data.SqlClient
+
 Public Class PRP13
-    Inherits System.Windows.Forms.Form
+    ''' <summary>Fills the month's wage, pay rows and social security of the pay-type-0 rows into each insured employee's CS_SSO row
+    ''' of the year (PRP13_PROC001); the procedure's ROW_COUNT is the number of rows it filled.</summary>
+    Private Sub ProcessData()
+        Try
+            sqlconn.Open()
+            Dim cmd As SqlCommand = sqlconn.CreateCommand
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "[PRP13_PROC001]"
+            cmd.Parameters.AddWithValue("@p_YEAR", TbxYEAR.Text.Trim)
+            cmd.Parameters.AddWithValue("@p_MONTH", TbxMONTH.Text.Trim)
+            cmd.Parameters.AddWithValue("@p_USER_ID", LoginUser)
+            Dim count As Object = cmd.ExecuteScalar()
+            MsgBox("ประมวลผลเรียบร้อยแล้ว " & count.ToString & " รายการ")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            sqlconn.Close()
+        End Try
+    End Sub
 
     Private Sub PRP13_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainMenu.NavPRP13.Enabled = True
     End Sub
 
     Private Sub PRP13_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "[PRP13] ประมวลผลเงินประกันสังคม ปจด."
+        sqlconn.ConnectionString = GetSqlConnString()
+        TbxMONTH.Text = Date.Now.Month.ToString
+        TbxYEAR.Text = Date.Now.Year.ToString
+    End Sub
+
+    Private Sub BtnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProcess.Click
+        If Not IsNumeric(TbxMONTH.Text.Trim) OrElse Val(TbxMONTH.Text) < 1 OrElse Val(TbxMONTH.Text) > 12 Then
+            MsgBox("กรุณากรอก เดือน (1-12) ก่อนสั่งประมวลผล")
+            TbxMONTH.Focus()
+            Return
+        End If
+        If TbxYEAR.Text.Trim.Length <> 4 Then
+            MsgBox("กรุณากรอก ปี ก่อนสั่งประมวลผล")
+            TbxYEAR.Focus()
+            Return
+        End If
+        If MsgBox("ประมวลผลเงินประกันสังคม เดือน " & TbxMONTH.Text.Trim & "/" & TbxYEAR.Text.Trim & " ใช่หรือไม่?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            ProcessData()
+        End If
     End Sub
 End Class

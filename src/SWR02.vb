@@ -1,11 +1,72 @@
+Imports System.Data.SqlClient
+Imports System.Globalization
+Imports System.IO
+
 Public Class SWR02
-    Inherits System.Windows.Forms.Form
+    Private ReadOnly Months() As String = {"JAN", "FEB", "MAR", "APR", "MAY", "JUN", "JUL", "AUG", "SEP", "OCT", "NOV", "DEC"}
+
+    ''' <summary>An amount with two decimals; a blank amount is 0.00.</summary>
+    Private Function Amount(ByVal value As Object) As String
+        Return If(IsDBNull(value), 0D, CDec(value)).ToString("0.00", CultureInfo.InvariantCulture)
+    End Function
+
+    ''' <summary>Writes the month's social security file: a first line with the company's SW_ID and SW_PERCENT, then one line
+    ''' an employee of CS_SSO for the year: SW_ID, PCODE, PNAME, the month's WAGE and AMT.</summary>
+    Friend Sub WriteFile(ByVal path As String)
+        Dim m As String = Months(CInt(TbxMONTH.Text.Trim) - 1)
+        Dim lines As New List(Of String)
+        Dim count As Integer = 0
+        Try
+            sqlconn.Open()
+            Dim cmd As SqlCommand = sqlconn.CreateCommand
+            cmd.CommandText = "select SW_ID, SW_PERCENT from CS_MASTER"
+            Using reader As SqlDataReader = cmd.ExecuteReader
+                If reader.Read Then lines.Add(reader("SW_ID").ToString & "|" & Amount(reader("SW_PERCENT")))
+            End Using
+            cmd.CommandText = "select S.SW_ID, S.PCODE, E.PNAME, S." & m & "_WAGE WAGE, S." & m & "_AMT AMT " & _
+                              " from CS_SSO S, CS_EMPLOYEE E where S.PCODE = E.PCODE and S.[YEAR] = @YEAR order by S.PCODE"
+            cmd.Parameters.AddWithValue("@YEAR", TbxYEAR.Text.Trim)
+            Using reader As SqlDataReader = cmd.ExecuteReader
+                While reader.Read
+                    lines.Add(String.Join("|", reader("SW_ID").ToString, reader("PCODE").ToString, reader("PNAME").ToString, _
+                                          Amount(reader("WAGE")), Amount(reader("AMT"))))
+                    count += 1
+                End While
+            End Using
+            File.WriteAllLines(path, lines)
+            MsgBox("บันทึกข้อมูลเรียบร้อยแล้ว " & count & " รายการ")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            sqlconn.Close()
+        End Try
+    End Sub
 
     Private Sub SWR02_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainMenu.NavSWR02.Enabled = True
     End Sub
 
     Private Sub SWR02_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "[SWR02] บันทึกข้อมูลลง Diskette ส่ง สปส."
+        sqlconn.ConnectionString = GetSqlConnString()
+        TbxMONTH.Text = Date.Now.Month.ToString
+        TbxYEAR.Text = Date.Now.Year.ToString
+    End Sub
+
+    Private Sub BtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSave.Click
+        If Not IsNumeric(TbxMONTH.Text.Trim) OrElse Val(TbxMONTH.Text) < 1 OrElse Val(TbxMONTH.Text) > 12 Then
+            MsgBox("กรุณากรอก เดือน (1-12) ก่อนสั่งบันทึก")
+            TbxMONTH.Focus()
+            Return
+        End If
+        If TbxYEAR.Text.Trim.Length <> 4 Then
+            MsgBox("กรุณากรอก ปี ก่อนสั่งบันทึก")
+            TbxYEAR.Focus()
+            Return
+        End If
+        SaveFileDialog1.Filter = "Text File (*.txt)|*.txt"
+        SaveFileDialog1.FileName = "SWR02_" & TbxYEAR.Text.Trim & "_" & TbxMONTH.Text.Trim.PadLeft(2, "0"c) & ".txt"
+        If SaveFileDialog1.ShowDialog = DialogResult.OK Then
+            WriteFile(SaveFileDialog1.FileName)
+        End If
     End Sub
 End Class
