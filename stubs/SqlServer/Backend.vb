@@ -136,7 +136,6 @@ Class Backend
             ctx.UsedParams.Clear()
             pg = Rewriter.Rewrite(tsql, ctx)
         End If
-        If w1 = "create" OrElse w1 = "drop" OrElse w1 = "alter" Then SyncLock KindsCache : KindsCache.Remove(Database) : End SyncLock
         Exec(w, pg, ctx, args, names, doneToken, w1)
         If first.StartsWith("create table") Then Procedures.RememberNames(Me, tsql)
     End Sub
@@ -311,34 +310,23 @@ Class Backend
 
     ' ---------------------------------------------------------------- column kinds for string "+"
 
-    Private Shared ReadOnly KindsCache As New Dictionary(Of String, Tuple(Of HashSet(Of String), HashSet(Of String)))
-
-    ''' <summary>Fills ctx with the names of text and numeric columns of this database (names that are both are left out).</summary>
+    ''' <summary>Fills ctx with the names of text and numeric columns of this database (names that are both are left out),
+    ''' read anew each time, since a schema load in another process may change them.</summary>
     Sub ColumnKinds(ctx As RewriteContext)
-        Dim k As Tuple(Of HashSet(Of String), HashSet(Of String)) = Nothing
-        SyncLock KindsCache
-            KindsCache.TryGetValue(Database, k)
-        End SyncLock
-        If k Is Nothing Then
-            Dim txt As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase), num As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
-            Using cmd As New NpgsqlCommand("SELECT column_name, data_type FROM information_schema.columns WHERE table_schema = current_schema()", Conn, Tx)
-                Using rd = cmd.ExecuteReader()
-                    While rd.Read()
-                        Dim dt = rd.GetString(1)
-                        If dt.Contains("char") OrElse dt = "text" Then txt.Add(rd.GetString(0))
-                        If dt = "integer" OrElse dt = "numeric" OrElse dt = "smallint" OrElse dt = "bigint" OrElse dt = "double precision" OrElse dt = "real" Then num.Add(rd.GetString(0))
-                    End While
-                End Using
+        Dim txt As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase), num As New HashSet(Of String)(StringComparer.OrdinalIgnoreCase)
+        Using cmd As New NpgsqlCommand("SELECT column_name, data_type FROM information_schema.columns WHERE table_schema = current_schema()", Conn, Tx)
+            Using rd = cmd.ExecuteReader()
+                While rd.Read()
+                    Dim dt = rd.GetString(1)
+                    If dt.Contains("char") OrElse dt = "text" Then txt.Add(rd.GetString(0))
+                    If dt = "integer" OrElse dt = "numeric" OrElse dt = "smallint" OrElse dt = "bigint" OrElse dt = "double precision" OrElse dt = "real" Then num.Add(rd.GetString(0))
+                End While
             End Using
-            Dim both = txt.Intersect(num).ToList()
-            txt.ExceptWith(both) : num.ExceptWith(both)
-            k = Tuple.Create(txt, num)
-            SyncLock KindsCache
-                KindsCache(Database) = k
-            End SyncLock
-        End If
-        ctx.TextColumns = k.Item1
-        ctx.NumberColumns = k.Item2
+        End Using
+        Dim both = txt.Intersect(num).ToList()
+        txt.ExceptWith(both) : num.ExceptWith(both)
+        ctx.TextColumns = txt
+        ctx.NumberColumns = num
     End Sub
 
     ' ---------------------------------------------------------------- requests

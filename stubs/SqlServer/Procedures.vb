@@ -18,7 +18,6 @@ End Class
 
 Module Procedures
     Private Const Table = "sqlserver_standin_procedures"
-    Private ReadOnly Cache As New Dictionary(Of String, ProcDef)(StringComparer.OrdinalIgnoreCase)
 
     ''' <summary>A name as the program writes it ([X], dbo.X, db.dbo.[X]) → X.</summary>
     Function PlainName(name As String) As String
@@ -113,10 +112,6 @@ Module Procedures
         Return If(d.TryGetValue(name, s), s, name)
     End Function
 
-    Private Function Key(b As Backend, name As String) As String
-        Return b.Database & "|" & name
-    End Function
-
     Private Sub EnsureTable(b As Backend)
         Using cmd As New NpgsqlCommand("CREATE TABLE IF NOT EXISTS " & Table & " (name varchar(128) PRIMARY KEY, source text NOT NULL)", b.Conn, b.Tx)
             cmd.ExecuteNonQuery()
@@ -132,7 +127,6 @@ Module Procedures
             cmd.Parameters.AddWithValue("s", source)
             cmd.ExecuteNonQuery()
         End Using
-        SyncLock Cache : Cache(Key(b, p.Name)) = p : End SyncLock
     End Sub
 
     ''' <summary>DROP PROCEDURE [IF EXISTS] name</summary>
@@ -145,16 +139,11 @@ Module Procedures
             cmd.Parameters.AddWithValue("n", name.ToLowerInvariant())
             If cmd.ExecuteNonQuery() = 0 AndAlso Not ifExists Then Throw New InvalidOperationException("Cannot drop the procedure '" & name & "', because it does not exist.")
         End Using
-        SyncLock Cache : Cache.Remove(Key(b, name)) : End SyncLock
     End Sub
 
-    ''' <summary>The procedure called by name, or Nothing.</summary>
+    ''' <summary>The procedure called by name, or Nothing; read anew each call, since a schema load in another process may replace it.</summary>
     Function Find(b As Backend, rpcName As String) As ProcDef
         Dim name = PlainName(rpcName)
-        Dim p As ProcDef = Nothing
-        SyncLock Cache
-            If Cache.TryGetValue(Key(b, name), p) Then Return p
-        End SyncLock
         Dim source As Object
         Using cmd As New NpgsqlCommand("SELECT CASE WHEN to_regclass('" & Table & "') IS NULL THEN NULL ELSE 1 END", b.Conn, b.Tx)
             If TypeOf cmd.ExecuteScalar() Is DBNull Then Return Nothing
@@ -164,9 +153,7 @@ Module Procedures
             source = cmd.ExecuteScalar()
         End Using
         If source Is Nothing OrElse TypeOf source Is DBNull Then Return Nothing
-        p = Parse(CStr(source))
-        SyncLock Cache : Cache(Key(b, name)) = p : End SyncLock
-        Return p
+        Return Parse(CStr(source))
     End Function
 
     ''' <summary>CREATE FUNCTION dbo.F(@a type, ...) RETURNS type AS BEGIN RETURN (expr) END → a PostgreSQL SQL function.</summary>
