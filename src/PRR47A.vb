@@ -1,11 +1,41 @@
+Imports System.Data.SqlClient
+
 Public Class PRR47A
-    Inherits System.Windows.Forms.Form
+    ''' <summary>Each employee's income, fund, social security and tax of the year into CS_TAX_REDUCT and CS_TAX_YEAR; the procedure's ROW_COUNT is the number of employees it totalled.</summary>
+    Private Sub ProcessData()
+        Try
+            sqlconn.Open()
+            Dim cmd As SqlCommand = sqlconn.CreateCommand
+            cmd.CommandType = CommandType.StoredProcedure
+            cmd.CommandText = "[PRR47A_PROC001]"
+            cmd.Parameters.AddWithValue("@p_YEAR", TbxYEAR.Text.Trim)
+            cmd.Parameters.AddWithValue("@p_USER_ID", LoginUser)
+            Dim count As Object = cmd.ExecuteScalar()
+            MsgBox("ประมวลผลเรียบร้อยแล้ว " & count.ToString & " รายการ")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        Finally
+            sqlconn.Close()
+        End Try
+    End Sub
 
     Private Sub PRR47A_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         MainMenu.NavPRR47A.Enabled = True
     End Sub
 
     Private Sub PRR47A_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Me.Text = "[PRR47A] ประมวลผลการหักภาษี ณ ที่จ่าย"
+        sqlconn.ConnectionString = GetSqlConnString()
+        TbxYEAR.Text = Date.Now.Year.ToString
+    End Sub
+
+    Private Sub BtnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProcess.Click
+        If TbxYEAR.Text.Trim = "" Then
+            MsgBox("กรุณากรอก ปี ก่อนสั่งประมวลผล")
+            TbxYEAR.Focus()
+            Return
+        End If
+        If MsgBox("ประมวลผลการหักภาษี ณ ที่จ่าย ปี " & TbxYEAR.Text.Trim & " ใช่หรือไม่?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            ProcessData()
+        End If
     End Sub
 End Class
