@@ -430,13 +430,16 @@ SELECT FUND_NO, convert(varchar(10), FUND_DATE, 103) FUND_DATE FROM CS_EMPLOYEE 
 END
 GO
 -- PED01 BtnCreateFundNo: gives the employee the next fund number and the fund date
+-- (the next after the highest all-digit fund number; other fund numbers, e.g. F-10A, are not counted)
 CREATE PROCEDURE CS_CREATE_FUND_NO
     @p_PCODE varchar(10), @p_FUND_DATE datetime, @p_USER_ID varchar(20)
 AS
 BEGIN
 SET NOCOUNT ON;
 UPDATE CS_EMPLOYEE SET
-    FUND_NO = COALESCE(FUND_NO, (SELECT CAST(1 + COALESCE(MAX(CAST(F.FUND_NO AS int)), 0) AS varchar(20)) FROM CS_EMPLOYEE F)),
+    FUND_NO = COALESCE(FUND_NO, (SELECT CAST(1 + COALESCE(MAX(CASE WHEN F.FUND_NO <> ''
+        AND REPLACE(TRANSLATE(F.FUND_NO, '0123456789', '##########'), '#', '') = '' THEN CAST(F.FUND_NO AS int) END), 0)
+        AS varchar(20)) FROM CS_EMPLOYEE F)),
     FUND_DATE = @p_FUND_DATE, USER_ID = @p_USER_ID, UPDATE_TIME = getdate()
 WHERE PCODE = @p_PCODE;
 END

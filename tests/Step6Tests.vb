@@ -144,7 +144,7 @@ Public Class Step6Tests
     <Fact>
     Public Sub Ped01EnrolsInTheFundDeletesReusesAndReports()
         NewEmployees()
-        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, GCODE) values ('W6T5', 'FUND MEMBER', '1100')")
+        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, GCODE, FUND_NO) values ('W6T5', 'FUND MEMBER', '1100', NULL), ('W6T7', 'LETTERED', '1100', 'F-6X'), ('W6T8', 'NUMBERED', '1100', '990041')")
         Using d As New Dialogs, f = OpenPed01("W6T5")
             Assert.True(f.BtnCreateFundNo.Visible)
             f.BtnCreateFundNo.PerformClick()
@@ -153,8 +153,8 @@ Public Class Step6Tests
             f.BtnCreateFundNo.PerformClick()
             Assert.Equal("นำเข้ากองทุนเรียบร้อยแล้ว", d.Last)
             Leave(f, f.TbxPCODE, f.TbxPNAME)
-            Assert.Equal(Db.Scalar("select FUND_NO from CS_EMPLOYEE where PCODE = 'W6T5'").ToString, f.TbxFundNo.Text)
-            Assert.NotEqual("", f.TbxFundNo.Text)
+            Assert.Equal("990042", Db.Scalar("select FUND_NO from CS_EMPLOYEE where PCODE = 'W6T5'"))
+            Assert.Equal("990042", f.TbxFundNo.Text)
             Assert.Equal("01/02/2091", f.TbxFUND_DATE.Text)
 
             f.BtnDelete.PerformClick()
