@@ -392,7 +392,7 @@ Partial Public Class MainMenu
 
     Private Sub NavPRR32_2_LinkClicked(ByVal sender As System.Object, ByVal e As DevExpress.XtraNavBar.NavBarLinkEventArgs) Handles NavPRR32_2.LinkClicked
         Dim _FormName As New PRR32
-        NavPRR32.Enabled = False
+        NavPRR32_2.Enabled = False
         _FormName.Show()
     End Sub
 
