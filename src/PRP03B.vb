@@ -1,9 +1,22 @@
 Imports System.Data.SqlClient
 
 Public Class PRP03B
-    ' Tax of the bonus rows of a pay date and pay type (PRP03B_PROC001, see the schema).
-    Private Sub PRP03B_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    ' Tax of the bonus rows of a pay date and pay type (PRP03B_PROC001, see the schema). PRP03C and PRP03D are
+    ' this screen with the pay type fixed.
+    Protected Sub FixPayType(ByVal payType As String, ByVal caption As String)
+        TbxPAY_TYPE.Text = payType
+        TbxPAY_TYPE.Visible = False
+        LabelControl2.Visible = False
+        GroupControl1.Text = caption
+        Me.Text = caption
+    End Sub
+
+    Protected Overridable Sub EnableLink()
         MainMenu.NavPRP03B.Enabled = True
+    End Sub
+
+    Private Sub PRP03B_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        EnableLink()
     End Sub
 
     Private Sub PRP03B_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
