@@ -257,13 +257,13 @@ Partial Public Class PED01
     End Sub
 
     Private Sub LueED_CODE_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LueED_CODE.Leave
-        TbxED_NAME.Text = LueED_CODE.Properties.GetDataSourceValue("ED_NAME", LueED_CODE.ItemIndex).ToString
-        TbxED_BRANCH.Text = IIf(LueED_CODE.Properties.GetDataSourceValue("BRANCH", LueED_CODE.ItemIndex) Is Nothing, "", LueED_CODE.Properties.GetDataSourceValue("BRANCH", LueED_CODE.ItemIndex).ToString)
+        TbxED_NAME.Text = If(LueED_CODE.Properties.GetDataSourceValue("ED_NAME", LueED_CODE.ItemIndex) Is Nothing, "", LueED_CODE.Properties.GetDataSourceValue("ED_NAME", LueED_CODE.ItemIndex).ToString)
+        TbxED_BRANCH.Text = If(LueED_CODE.Properties.GetDataSourceValue("BRANCH", LueED_CODE.ItemIndex) Is Nothing, "", LueED_CODE.Properties.GetDataSourceValue("BRANCH", LueED_CODE.ItemIndex).ToString)
     End Sub
 
     Private Sub LueGCODE_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles LueGCODE.Leave
-        TbxGPOSITION.Text = LueGCODE.Properties.GetDataSourceValue("GPOSITION", LueGCODE.ItemIndex).ToString
-        TbxGNAME.Text = LueGCODE.Properties.GetDataSourceValue("GNAME", LueGCODE.ItemIndex).ToString
+        TbxGPOSITION.Text = If(LueGCODE.Properties.GetDataSourceValue("GPOSITION", LueGCODE.ItemIndex) Is Nothing, "", LueGCODE.Properties.GetDataSourceValue("GPOSITION", LueGCODE.ItemIndex).ToString)
+        TbxGNAME.Text = If(LueGCODE.Properties.GetDataSourceValue("GNAME", LueGCODE.ItemIndex) Is Nothing, "", LueGCODE.Properties.GetDataSourceValue("GNAME", LueGCODE.ItemIndex).ToString)
     End Sub
 
     Private Sub BtnCreateFundNo_Click(sender As System.Object, e As System.EventArgs) Handles BtnCreateFundNo.Click

@@ -142,6 +142,25 @@ Public Class Step6Tests
     End Sub
 
     <Fact>
+    Public Sub Ped01LeavesEmptyLookUpsBlankThenSavesThePickedDepartment()
+        NewEmployees()
+        Using d As New Dialogs, f = OpenPed01("W6T9")
+            f.TbxPNAME.Text = "NO DEPARTMENT YET"
+            f.BtnSave.PerformClick()
+            Assert.Equal("กรุณากรอก รหัสหน่วยงาน ก่อนสั่งบันทึก", d.Last)
+            Leave(f, f.LueGCODE, f.TbxPNAME)
+            Leave(f, f.LueED_CODE, f.TbxPNAME)
+            Assert.Equal({"", "", ""}, {f.TbxGNAME.Text, f.TbxGPOSITION.Text, f.TbxED_NAME.Text})
+            f.LueGCODE.EditValue = "2000"
+            Leave(f, f.LueGCODE, f.TbxPNAME)
+            Assert.Equal("ฝ่ายธุรกิจ", f.TbxGNAME.Text)
+            f.BtnSave.PerformClick()
+            f.Close()
+        End Using
+        Assert.Equal("2000", Db.Scalar("select GCODE from CS_EMPLOYEE where PCODE = 'W6T9'"))
+    End Sub
+
+    <Fact>
     Public Sub Ped01EnrolsInTheFundDeletesReusesAndReports()
         NewEmployees()
         Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, GCODE, FUND_NO) values ('W6T5', 'FUND MEMBER', '1100', NULL), ('W6T7', 'LETTERED', '1100', 'F-6X'), ('W6T8', 'NUMBERED', '1100', '990041')")
