@@ -898,19 +898,21 @@ UPDATE CS_END_YEAR SET GRADE = @p_GRADE, INCREMENT = @p_INCREMENT, EXTRA_INCREME
 WHERE PCODE = @p_PCODE AND YEAR = @p_YEAR;
 END
 GO
--- LEK04: the year's rows from the previous year's new salary and position, for employees not cancelled; rows that
+-- LEK04: the year's rows for employees not cancelled that have none: from the previous year's new salary and position
+-- (its old ones where no new one was set), or from the employee master where there is no previous row; rows that
 -- exist are left alone. The count comes first: once inserted, the new rows would no longer be told from the old.
 CREATE PROCEDURE LEK04_PROC001 @p_YEAR varchar(4), @p_USER_ID varchar(20)
 AS
 BEGIN
 SET NOCOUNT ON;
-SELECT COUNT(*) AS ROW_COUNT FROM CS_END_YEAR P, CS_EMPLOYEE E
-WHERE P.PCODE = E.PCODE AND E.CANCEL_FLAG IS NULL AND P.YEAR = CAST(CAST(@p_YEAR AS int) - 1 AS varchar(4))
-  AND NOT EXISTS (SELECT * FROM CS_END_YEAR N WHERE N.PCODE = P.PCODE AND N.YEAR = @p_YEAR);
+SELECT COUNT(*) AS ROW_COUNT FROM CS_EMPLOYEE E
+WHERE E.CANCEL_FLAG IS NULL AND NOT EXISTS (SELECT * FROM CS_END_YEAR N WHERE N.PCODE = E.PCODE AND N.YEAR = @p_YEAR);
 INSERT INTO CS_END_YEAR (PCODE, YEAR, OLD_SALARY, OLD_POSITION, USER_ID, UPDATE_TIME)
-SELECT P.PCODE, @p_YEAR, P.NEW_SALARY, P.NEW_POSITION, @p_USER_ID, getdate() FROM CS_END_YEAR P, CS_EMPLOYEE E
-WHERE P.PCODE = E.PCODE AND E.CANCEL_FLAG IS NULL AND P.YEAR = CAST(CAST(@p_YEAR AS int) - 1 AS varchar(4))
-  AND NOT EXISTS (SELECT * FROM CS_END_YEAR N WHERE N.PCODE = P.PCODE AND N.YEAR = @p_YEAR);
+SELECT E.PCODE, @p_YEAR,
+    CASE WHEN P.PCODE IS NULL THEN E.SALARY ELSE ISNULL(P.NEW_SALARY, P.OLD_SALARY) END,
+    CASE WHEN P.PCODE IS NULL THEN E.POS_AMT ELSE ISNULL(P.NEW_POSITION, P.OLD_POSITION) END, @p_USER_ID, getdate()
+FROM CS_EMPLOYEE E LEFT JOIN CS_END_YEAR P ON P.PCODE = E.PCODE AND P.YEAR = CAST(CAST(@p_YEAR AS int) - 1 AS varchar(4))
+WHERE E.CANCEL_FLAG IS NULL AND NOT EXISTS (SELECT * FROM CS_END_YEAR N WHERE N.PCODE = E.PCODE AND N.YEAR = @p_YEAR);
 END
 GO
 -- LEK10: the year's new salaries into the employee master

@@ -1,16 +1,17 @@
 ''' <summary>
-''' Step 12, salary increases: LEK04 carries the year forward, PRP15B/PRP15 grades, PRP15C and PEP15 compute,
-''' LEK03 edits one row, LEK10 copies the new salary into CS_EMPLOYEE. Employees W12A/W12B/W12C, years 2090/2091.
+''' Step 12, salary increases: LEK04 carries the year forward or starts it from the employee master, PRP15B/PRP15
+''' grades, PRP15C and PEP15 compute, LEK03 edits one row, LEK10 copies the new salary into CS_EMPLOYEE.
+''' Employees W12A/W12B/W12C/W12D, years 2090/2091.
 ''' </summary>
 Public Class Step12Tests
     Private Const Y As String = "2091"
 
-    ''' <summary>W12A and W12B active, W12C cancelled; each with a 2090 row; none in 2091.</summary>
+    ''' <summary>W12A and W12B active, W12C cancelled; each with a 2090 row (W12B's with no new position); none in 2091.</summary>
     Private Sub SetUp()
-        Db.Exec("delete from CS_END_YEAR where PCODE in ('W12A', 'W12B', 'W12C') or YEAR in ('2090', '2091')")
-        Db.Exec("delete from CS_EMPLOYEE where PCODE in ('W12A', 'W12B', 'W12C')")
+        Db.Exec("delete from CS_END_YEAR where PCODE like 'W12%' or YEAR in ('2090', '2091')")
+        Db.Exec("delete from CS_EMPLOYEE where PCODE like 'W12%'")
         Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, SALARY, CANCEL_FLAG) values ('W12A', 'Step12 A', 20000, NULL), ('W12B', 'Step12 B', 30000, NULL), ('W12C', 'Step12 C', 10000, '*')")
-        Db.Exec("insert into CS_END_YEAR (PCODE, YEAR, NEW_SALARY, NEW_POSITION) values ('W12A', '2090', 20000, 1000), ('W12B', '2090', 30000, NULL), ('W12C', '2090', 10000, NULL)")
+        Db.Exec("insert into CS_END_YEAR (PCODE, YEAR, NEW_SALARY, NEW_POSITION, OLD_POSITION) values ('W12A', '2090', 20000, 1000, 900), ('W12B', '2090', 30000, NULL, 500), ('W12C', '2090', 10000, NULL, NULL)")
     End Sub
 
     Private Sub AddYearRow(ByVal pcode As String, ByVal oldSalary As Decimal, ByVal grade As Object, ByVal inc As Object, ByVal extra As Object)
@@ -32,21 +33,31 @@ Public Class Step12Tests
         End Using
     End Function
 
+    ''' <summary>Gives the other tests' employees a row of the year, so that LEK04 counts only this class's.</summary>
+    Private Sub OthersHaveTheYear()
+        Db.Exec("insert into CS_END_YEAR (PCODE, YEAR) select PCODE, @p0 from CS_EMPLOYEE where PCODE not like 'W12%'", Y)
+    End Sub
+
     <Fact>
-    Public Sub LEK04CarriesLastYearsNewSalaryForwardForEmployeesNotCancelled()
+    Public Sub LEK04CarriesLastYearsNewSalaryForwardOrStartsFromTheEmployee()
         SetUp()
+        OthersHaveTheYear()
+        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, SALARY, POS_AMT) values ('W12D', 'Step12 D', 15000, 700)")
         Dim f As New LEK04
-        Assert.Equal("ประมวลผลเรียบร้อยแล้ว 2 รายการ", Process(f, f.TbxYEAR, f.BtnProcess))
+        Assert.Equal("ประมวลผลเรียบร้อยแล้ว 3 รายการ", Process(f, f.TbxYEAR, f.BtnProcess))
         Dim r = Row("W12A")
         Assert.Equal(20000D, CDec(r("OLD_SALARY")))
         Assert.Equal(1000D, CDec(r("OLD_POSITION")))
         Assert.Equal("renvalin", r("USER_ID"))
+        Assert.Equal(500D, CDec(Row("W12B")("OLD_POSITION")))
+        Assert.Equal({15000D, 700D}, {CDec(Row("W12D")("OLD_SALARY")), CDec(Row("W12D")("OLD_POSITION"))})
         Assert.Equal(0, Db.Table("select * from CS_END_YEAR where PCODE = 'W12C' and YEAR = @p0", Y).Rows.Count)
     End Sub
 
     <Fact>
     Public Sub LEK04LeavesExistingRowsAlone()
         SetUp()
+        OthersHaveTheYear()
         AddYearRow("W12B", 31000, "A", 500, Nothing)
         Dim f As New LEK04
         Assert.Equal("ประมวลผลเรียบร้อยแล้ว 1 รายการ", Process(f, f.TbxYEAR, f.BtnProcess))
