@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 
 Public Class GLDATA
 
+    Private loadFailed As Boolean = False
+
 
     Private Sub ClearControl()
         TbxGCodeFrom.Text = ""
@@ -13,6 +15,7 @@ Public Class GLDATA
 
     Private Sub loadData()
 
+        loadFailed = False
         Try
             sqlconn.Open()
 
@@ -85,8 +88,8 @@ Public Class GLDATA
             Dim rowGCODE_2000 As DataRow = DataTable1.NewRow
             Dim rowGCODE_2001 As DataRow = DataTable1.NewRow
 
-            Dim Index_GCODE_2000 = 0
-            Dim Index_GCODE_2001 = 0
+            Dim Index_GCODE_2000 = -1
+            Dim Index_GCODE_2001 = -1
 
             rowGCODE_2000.Item("OT_INC") = 0.00
             rowGCODE_2000.Item("OT_PLUS_INC") = 0.00
@@ -145,13 +148,14 @@ Public Class GLDATA
             ' The 2000 subtotal goes just below the last row with GCODE 2000. Inserting it shifts
             ' every later row down by one, so the 2001 index moves too when it lies below. For
             ' example, with 2000 last at index 3 and 2001 last at index 5, the 2000 subtotal lands
-            ' at 4 and the 2001 subtotal at 7. If no row has a given code, its index stays 0 and
-            ' that subtotal goes in at position 1.
-            DataTable1.Rows.InsertAt(rowGCODE_2000, Index_GCODE_2000 + 1)
-            If Index_GCODE_2001 > Index_GCODE_2000 Then Index_GCODE_2001 += 1
-            DataTable1.Rows.InsertAt(rowGCODE_2001, Index_GCODE_2001 + 1)
+            ' at 4 and the 2001 subtotal at 7. If no row has a given code, its index stays -1 and
+            ' that subtotal is not inserted.
+            If Index_GCODE_2000 >= 0 Then DataTable1.Rows.InsertAt(rowGCODE_2000, Index_GCODE_2000 + 1)
+            If Index_GCODE_2000 >= 0 AndAlso Index_GCODE_2001 > Index_GCODE_2000 Then Index_GCODE_2001 += 1
+            If Index_GCODE_2001 >= 0 Then DataTable1.Rows.InsertAt(rowGCODE_2001, Index_GCODE_2001 + 1)
 
         Catch ex As Exception
+            loadFailed = True
             MsgBox(ex.Message)
         Finally
             ' This runs on success or failure, so each call that opens the connection also closes
@@ -199,8 +203,9 @@ Public Class GLDATA
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
             ' The grid is reloaded from the current inputs so the file matches them. A load error
-            ' only shows a message, and the export still runs.
+            ' shows a message and stops the export.
             loadData()
+            If loadFailed Then Exit Sub
 
             Try
 
@@ -209,11 +214,12 @@ Public Class GLDATA
                 ' the file. It is turned back on afterwards.
                 Me.GridView1.OptionsView.ColumnAutoWidth = False
                 Me.GridView1.ExportToXls(SaveFileDialog1.FileName, True)
-                Me.GridView1.OptionsView.ColumnAutoWidth = True
                 MsgBox("Export complete")
 
             Catch ex As Exception
                 MsgBox(ex.Message)
+            Finally
+                Me.GridView1.OptionsView.ColumnAutoWidth = True
             End Try
 
 

@@ -96,8 +96,8 @@ Public Class Step6Tests
             f.TbxPayDate.Text = "25/01/2091"
             f.BtnViewData.PerformClick()
             Dim rows = f.DataTable1.Rows.Cast(Of DataRow).Select(Function(r) r("GCODE").ToString & "|" & r("GNAME").ToString & "|" & Val(r("TOTAL_INC").ToString)).ToArray
-            Assert.Equal({"1100|ฝ่ายบัญชี|500", "2001|ฝ่ายธุรกิจ|0", "2000|SALES ONE|1000", "2000|ฝ่ายธุรกิจ|1000", "|TOTAL|1500"}, rows)
-            Dim total = f.DataTable1.Rows(4)
+            Assert.Equal({"1100|ฝ่ายบัญชี|500", "2000|SALES ONE|1000", "2000|ฝ่ายธุรกิจ|1000", "|TOTAL|1500"}, rows)
+            Dim total = f.DataTable1.Rows(3)
             Assert.Equal({120.0, 30.0, 75.0}, {Val(total("OT_INC").ToString), Val(total("FUND").ToString), Val(total("SSO").ToString)})
             f.Close()
         End Using
