@@ -115,6 +115,7 @@ Public Class ImageBox
         gr.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBicubic
 
         gr.DrawImage(InputImage, 0, 0, NewSize.Width, NewSize.Height)
+        gr.Dispose()
 
         Return bmp
 
@@ -126,6 +127,7 @@ Public Class ImageBox
             ' Pictures within the limit are still redrawn into a new bitmap of the same size; only
             ' a zero limit keeps the loaded image itself.
             Me.PictureEdit1.Image = ResizeImage(MyImage, LimitSize)
+            If Me.PictureEdit1.Image IsNot MyImage Then MyImage.Dispose()
         End If
 
     End Sub
