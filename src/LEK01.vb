@@ -248,11 +248,11 @@ Partial Public Class LEK01
         '##########################
         '1. SQL สำหรับการเลือกรายการ Lookup
         '##########################
-        sqlAll = " SELECT S.PCODE,E.PNAME FROM " & _
+        sqlAll = " SELECT DISTINCT S.PCODE,E.PNAME FROM " & _
                     " CS_END_YEAR S, CS_EMPLOYEE E  " & _
                     " WHERE S.PCODE = E.PCODE AND S.PCODE LIKE '_@KEY' + '%' ORDER BY S.PCODE "
         '-- SQL COUNT สำหรับการนับ row
-        sqlAllCOUNT = " SELECT COUNT(*) ITEM_COUNT FROM " & _
+        sqlAllCOUNT = " SELECT COUNT(DISTINCT S.PCODE) ITEM_COUNT FROM " & _
                 " CS_END_YEAR S, CS_EMPLOYEE E  " & _
                 " WHERE S.PCODE = E.PCODE AND S.PCODE LIKE '_@KEY' + '%' "
 

@@ -22,9 +22,13 @@ Public Class Step7Tests
 
     <Fact>
     Public Sub LEK01SavesTheYearEndRecordAndSaysWhenThereIsNone()
-        Setup("insert into CS_END_YEAR (PCODE, YEAR, OLD_SALARY) values ('S7T1', '2025', 14000)")
+        Setup("insert into CS_END_YEAR (PCODE, YEAR, OLD_SALARY) values ('S7T1', '2025', 14000), ('S7T1', '2023', 13000)")
         Using d As New Dialogs, f As New LEK01
             f.Show()
+            f.TbxPCODE.Text = "S7T1"
+            f.TbxPCODE.Controls.OfType(Of DevExpress.XtraEditors.SimpleButton).First.PerformClick()
+            Assert.Equal("List Top 1 Items of 1 Items Found", f.TbxPCODE.LblCount.Text)
+            f.TbxPCODE.PopUpTextBox.ClosePopup()
             f.TbxYEAR.Text = "2024"
             f.TbxPCODE.Text = "S7T1"
             LeaveBox(f.TbxYEAR, f.TbxGRADE)
@@ -36,7 +40,7 @@ Public Class Step7Tests
             f.TbxNEW_SALARY.Text = "14700"
             f.TbxIN_DATE.Text = "01/03/2020"
             f.BtnSave.PerformClick()
-            Dim r = Db.Table("select GRADE, NEW_SALARY, IN_DATE, USER_ID from CS_END_YEAR where PCODE = 'S7T1'").Rows(0)
+            Dim r = Db.Table("select GRADE, NEW_SALARY, IN_DATE, USER_ID from CS_END_YEAR where PCODE = 'S7T1' and YEAR = '2025'").Rows(0)
             Assert.Equal({"A", "14700.00", "2020-03-01", "renvalin"},
                          {r(0), CDec(r(1)).ToString("0.00"), CDate(r(2)).ToString("yyyy-MM-dd"), r(3)})
             Assert.Equal("01/03/2020", f.TbxIN_DATE.Text)
