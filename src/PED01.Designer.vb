@@ -409,11 +409,11 @@ Partial Class PED01
         Me.LueMC_CODE.Name = "LueMC_CODE"
         Me.LueMC_CODE.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.LueMC_CODE.Properties.Columns.AddRange(New DevExpress.XtraEditors.Controls.LookUpColumnInfo() {New DevExpress.XtraEditors.Controls.LookUpColumnInfo("MC_CODE", "รหัสเครื่องจักร", 20, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Default, DevExpress.Data.ColumnSortOrder.None), New DevExpress.XtraEditors.Controls.LookUpColumnInfo("MC_NAME", "ชื่อเครื่องจักร", 20, DevExpress.Utils.FormatType.None, "", True, DevExpress.Utils.HorzAlignment.Default, DevExpress.Data.ColumnSortOrder.None)})
-        Me.LueMC_CODE.Properties.DisplayMember = "GCODE"
+        Me.LueMC_CODE.Properties.DisplayMember = "MC_CODE"
         Me.LueMC_CODE.Properties.NullText = ""
         Me.LueMC_CODE.Properties.PopupWidth = 280
         Me.LueMC_CODE.Properties.SearchMode = DevExpress.XtraEditors.Controls.SearchMode.AutoComplete
-        Me.LueMC_CODE.Properties.ValueMember = "GCODE"
+        Me.LueMC_CODE.Properties.ValueMember = "MC_CODE"
         Me.LueMC_CODE.Size = New System.Drawing.Size(100, 20)
         Me.LueMC_CODE.TabIndex = 109
         '
