@@ -116,7 +116,7 @@ Partial Public Class PRP01
             " " & vbTab & ", T2.M_AMPHUR, T2.M_PROVINCE, T2.MA_AMPHUR, T2.MA_PROVINCE, T2.PIN_FATHER, T2.PIN_MOTHER, T2.PIN_FATHER_M, T2.PIN_MOTHER_M " & _
             " " & vbTab & ", T2.CANCEL_FLAG, convert(varchar(10),T2.CANCEL_DATE,103) CANCEL_DATE, T2.PIN_FATHER2, T2.PIN_MOTHER2, T2.PIN_FATHER_M2, T2.PIN_MOTHER_M2 " & _
             " " & vbTab & ", T2.HEALTH_AMT, T2.SPORT_AMT " & _
-            " " & vbTab & ", E.PNAME, E.NUMBER, E.GPOSITION, E.GCODE, E.GNAME, E.TAX_ID " & _
+            " " & vbTab & ", E.PNAME, E.NUMBER, E.GPOSITION, E.GCODE, E.GNAME, E.TAX_ID, T.PCODE TAX_PCODE " & _
             " FROM LORROZA_PAYROLL.dbo.CS_EMPLOYEE E LEFT JOIN (SELECT * FROM RENVALIN.DBO.CS_TAX_REDUCT WHERE [YEAR] = @YEAR) T ON E.PCODE = T.PCODE " & _
             " " & vbTab & vbTab & vbTab & vbTab & "LEFT JOIN CS_TAX_REDUCT2 T2 ON E.PCODE = T2.PCODE " & _
             " WHERE E.PCODE = @PCODE "
@@ -186,9 +186,13 @@ Partial Public Class PRP01
                 Me.TbxUpdateUser.Text = reader("USER_ID").ToString
                 Me.TbxUpdateTime.Text = reader("UPDATE_TIME").ToString
 
-                ' Reached whenever the employee exists, whether or not a tax record was found for
-                ' the year.
-                Me.BtnSave.Text = "UPDATE"
+                ' Reached whenever the employee exists; the mode depends on whether a tax record was
+                ' found for the year.
+                If IsDBNull(reader("TAX_PCODE")) Then
+                    Me.BtnSave.Text = "ADD"
+                Else
+                    Me.BtnSave.Text = "UPDATE"
+                End If
             Else
                 Me.BtnSave.Text = "ADD"
             End If

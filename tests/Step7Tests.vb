@@ -117,6 +117,7 @@ Public Class Step7Tests
             f.TbxPCODE.Text = "S7T1"
             LeaveBox(f.TbxPCODE, f.TbxINSUR_I)
             Assert.Equal("สมชาย ใจดี", f.TbxPNAME.Text)
+            Assert.Equal("ADD", f.BtnSave.Text)
             f.RdoMSTATUS.EditValue = "2"
             f.TbxINSUR_I.Text = "10000"
             f.TbxM_ID.Text = "3100000000001"
