@@ -6,11 +6,11 @@ Public Class ReportViewerMini
 
     ''' <summary>
     ''' The previous report is disposed before the new one is held. Passing the same document again
-    ''' disposes it and keeps the disposed object.
+    ''' keeps it without disposing it.
     ''' </summary>
     Public Sub InitReport(ByVal Report As CrystalDecisions.CrystalReports.Engine.ReportDocument)
 
-        If Not ActiveReport Is Nothing Then
+        If Not ActiveReport Is Nothing AndAlso Not ActiveReport Is Report Then
             ActiveReport.Dispose()
         End If
 
@@ -60,7 +60,8 @@ Public Class ReportViewerMini
             myTable.ApplyLogOnInfo(myTableLogonInfo)
             ' Tables whose name contains "proc" in any case get a database-qualified location, so
             ' "X" becomes "Db.dbo.X".
-            If myTable.Name.IndexOf("proc", StringComparison.OrdinalIgnoreCase) > -1 Then
+            If myTable.Name.IndexOf("proc", StringComparison.OrdinalIgnoreCase) > -1 AndAlso _
+               Not myTable.Location.StartsWith(myConnectionInfo.DatabaseName + ".dbo.", StringComparison.OrdinalIgnoreCase) Then
                 myTable.Location = myConnectionInfo.DatabaseName + ".dbo." + myTable.Location
             End If
             myTable.LogOnInfo.ConnectionInfo.ServerName = myConnectionInfo.ServerName
