@@ -68,6 +68,7 @@ Public Class TextBoxSearchPFRF
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            DataUpdating = False
             SearchSqlconn.Close()
         End Try
     End Sub
