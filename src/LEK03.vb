@@ -90,10 +90,10 @@ Public Class LEK03
         Dim sqlAll, sqlAllCOUNT As String
         Dim sqlAllFirst, sqlAllLast, sqlAllNext, sqlAllPREV, sqlOneRow As String
 
-        sqlAll = " SELECT S.PCODE,E.PNAME FROM " & _
+        sqlAll = " SELECT DISTINCT S.PCODE,E.PNAME FROM " & _
                     " CS_END_YEAR S, CS_EMPLOYEE E  " & _
                     " WHERE S.PCODE = E.PCODE AND S.PCODE LIKE '_@KEY' + '%' ORDER BY S.PCODE "
-        sqlAllCOUNT = " SELECT COUNT(*) ITEM_COUNT FROM " & _
+        sqlAllCOUNT = " SELECT COUNT(DISTINCT S.PCODE) ITEM_COUNT FROM " & _
                 " CS_END_YEAR S, CS_EMPLOYEE E  " & _
                 " WHERE S.PCODE = E.PCODE AND S.PCODE LIKE '_@KEY' + '%' "
         sqlAllFirst = " SELECT TOP 1 S.PCODE FROM CS_END_YEAR S, CS_EMPLOYEE E  " & _
