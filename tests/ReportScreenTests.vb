@@ -5,7 +5,7 @@ Imports CrystalDecisions.Shared
 ''' The report screens: values typed into a ReportViewer's parameter grid, VIEW REPORT, and what the Crystal
 ''' stand-in's viewer inside it was handed.
 ''' </summary>
-Public Class Step8Tests
+Public Class ReportScreenTests
     ''' <summary>Types "Param_id=value" pairs into the grid's Value column, presses VIEW REPORT and returns the
     ''' message box text ("" when none).</summary>
     Private Shared Function View(ByVal rv As ReportViewer, ByVal ParamArray values() As String) As String

@@ -1,16 +1,16 @@
 ''' <summary>
-''' Step 12, salary increases: LEK04 carries the year forward or starts it from the employee master, PRP15B/PRP15
+''' Salary increases: LEK04 carries the year forward or starts it from the employee master, PRP15B/PRP15
 ''' grades, PRP15C and PEP15 compute, LEK03 edits one row, LEK10 copies the new salary into CS_EMPLOYEE.
 ''' Employees W12A/W12B/W12C/W12D, years 2090/2091.
 ''' </summary>
-Public Class Step12Tests
+Public Class SalaryIncreaseTests
     Private Const Y As String = "2091"
 
     ''' <summary>W12A and W12B active, W12C cancelled; each with a 2090 row (W12B's with no new position); none in 2091.</summary>
     Private Sub SetUp()
         Db.Exec("delete from CS_END_YEAR where PCODE like 'W12%' or YEAR in ('2090', '2091')")
         Db.Exec("delete from CS_EMPLOYEE where PCODE like 'W12%'")
-        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, SALARY, CANCEL_FLAG) values ('W12A', 'Step12 A', 20000, NULL), ('W12B', 'Step12 B', 30000, NULL), ('W12C', 'Step12 C', 10000, '*')")
+        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, SALARY, CANCEL_FLAG) values ('W12A', 'RAISE A', 20000, NULL), ('W12B', 'RAISE B', 30000, NULL), ('W12C', 'RAISE C', 10000, '*')")
         Db.Exec("insert into CS_END_YEAR (PCODE, YEAR, NEW_SALARY, NEW_POSITION, OLD_POSITION) values ('W12A', '2090', 20000, 1000, 900), ('W12B', '2090', 30000, NULL, 500), ('W12C', '2090', 10000, NULL, NULL)")
     End Sub
 
@@ -42,7 +42,7 @@ Public Class Step12Tests
     Public Sub LEK04CarriesLastYearsNewSalaryForwardOrStartsFromTheEmployee()
         SetUp()
         OthersHaveTheYear()
-        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, SALARY, POS_AMT) values ('W12D', 'Step12 D', 15000, 700)")
+        Db.Exec("insert into CS_EMPLOYEE (PCODE, PNAME, SALARY, POS_AMT) values ('W12D', 'RAISE D', 15000, 700)")
         Dim f As New LEK04
         Assert.Equal("ประมวลผลเรียบร้อยแล้ว 3 รายการ", Process(f, f.TbxYEAR, f.BtnProcess))
         Dim r = Row("W12A")
@@ -102,7 +102,7 @@ Public Class Step12Tests
             f.TbxYEAR.Focus()
             f.GridControl1.Focus()
             Assert.Equal("W12A", f.DataTable1.Rows(0)("PCODE"))
-            Assert.Equal("Step12 A", f.DataTable1.Rows(0)("PNAME"))
+            Assert.Equal("RAISE A", f.DataTable1.Rows(0)("PNAME"))
             f.DataTable1.Rows(0)("GRADE") = "A"
             f.DataTable1.Rows(0)("EXTRA_INCREMENT") = "250"
             f.BtnSave.PerformClick()
@@ -159,7 +159,7 @@ Public Class Step12Tests
             f.TbxPCODE.Text = "W12A"
             f.TbxPCODE.Focus()
             f.TbxGRADE.Focus()
-            Assert.Equal("Step12 A", f.TbxPNAME.Text)
+            Assert.Equal("RAISE A", f.TbxPNAME.Text)
             Assert.Equal("A", f.TbxGRADE.Text)
             f.TbxGRADE.Text = "B"
             f.TbxNEW_SALARY.Text = "21500"

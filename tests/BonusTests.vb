@@ -1,6 +1,6 @@
-''' <summary>Step 11a: bonus rates (PRP07, PRP16), gross bonus (PRP18), its edit (PRP09) and its tax (PRP03B, PRP03C, PRP03D).
+''' <summary>Bonus rates (PRP07, PRP16), gross bonus (PRP18), its edit (PRP09) and its tax (PRP03B, PRP03C, PRP03D).
 ''' Year 2041 and employees W11A1 (salary 30000, salary rows of Oct 32000 and Nov 31000), W11A2 (left), W11A3 (salary 40000, no salary row).</summary>
-Public Class Step11aTests
+Public Class BonusTests
     Private Const PayDate As String = "20/12/2041"
 
     Private Shared Sub Setup()

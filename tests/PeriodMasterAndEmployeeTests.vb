@@ -1,8 +1,8 @@
 ''' <summary>
-''' Step 6: PERIOD, PRD04, GLDATA, PED01 and PEP01 through their own buttons, read back from the database.
+''' PERIOD, PRD04, GLDATA, PED01 and PEP01 through their own buttons, read back from the database.
 ''' Years 2091/2092 and codes W6T.. belong to these tests.
 ''' </summary>
-Public Class Step6Tests
+Public Class PeriodMasterAndEmployeeTests
     Private Shared Sub Leave(ByVal f As Form, ByVal box As Control, ByVal other As Control)
         f.ActiveControl = box
         f.ActiveControl = other

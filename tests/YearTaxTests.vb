@@ -2,7 +2,7 @@ Imports System.IO
 
 ''' <summary>The year's tax totals (PRR47A), the TAX91 and PRP46 files, the PRP47 report screen and the year-end PRP11,
 ''' on pay rows of the year 2041 of the employees W11B1 and W11B2.</summary>
-Public Class Step11bTests
+Public Class YearTaxTests
     ''' <summary>W11B1: two salary rows and a bonus; W11B2 (with a tax id): a reward and a special payment.</summary>
     Private Sub SetUpPayRows()
         Db.Exec("delete from CS_PERIOD_SALARY where YEAR = '2041'")

@@ -1,7 +1,7 @@
 Imports System.IO
 
-''' <summary>Step 10: social security and the provident fund — PRP13, SWR02, PRP05, PRP10, PRR11D, PRP08.</summary>
-Public Class Step10Tests
+''' <summary>Social security and the provident fund — PRP13, SWR02, PRP05, PRP10, PRR11D, PRP08.</summary>
+Public Class SocialSecurityAndFundTests
     ''' <summary>Employees W10A and W10B are insured and fund members, W10C neither; pay of 2031: two salary rows of
     ''' March for W10A and one for W10B, plus an April row and a bonus row of March that the month's sums leave out.</summary>
     Private Sub SetUpPay()

@@ -2,7 +2,7 @@
 ''' The four entry screens whose layout was missing: LEK01, PRD03, PRD05 and PRP01, each driven through its
 ''' own key boxes and buttons against the employee S7T1.
 ''' </summary>
-Public Class Step7Tests
+Public Class EntryScreenTests
     Private Shared Sub Setup(ByVal ParamArray rows() As String)
         For Each t In {"CS_EMPLOYEE", "CS_END_YEAR", "CS_SAVING", "CS_SSO", "CS_TAX_REDUCT", "CS_TAX_REDUCT2"}
             Db.Exec("delete from " & t & " where PCODE = 'S7T1'")

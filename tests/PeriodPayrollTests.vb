@@ -1,8 +1,8 @@
 Imports System.IO
 
-''' <summary>Step 9: the period payroll screens, on employees W9A1 (30,000, fund), W9A2 (60,000, leave and OT,
+''' <summary>The period payroll screens, on employees W9A1 (30,000, fund), W9A2 (60,000, leave and OT,
 ''' an allowance of 13,000) and W9A3, pay dates of 2093 (twelve salary dates and one bonus date).</summary>
-Public Class Step9Tests
+Public Class PeriodPayrollTests
     Private Const PayDate As String = "25/01/2093"
     Private ReadOnly DbDate As Date = New Date(2093, 1, 25)
 
