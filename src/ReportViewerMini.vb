@@ -78,10 +78,7 @@ Public Class ReportViewerMini
         connInfo.ServerName = Configuration.CFDataSource
         connInfo.DatabaseName = Configuration.CFDatabase
         connInfo.UserID = Configuration.CFUser
-        connInfo.Password = "<DB_PASSWORD>"
-        If Configuration.CFDataSource = "reportdb.example" Then
-            connInfo.Password = "<ALT_DB_PASSWORD>"
-        End If
+        connInfo.Password = Configuration.CFPasswd
         connInfo.Type = CrystalDecisions.Shared.ConnectionInfoType.SQL
         Return connInfo
 

@@ -222,10 +222,7 @@ Public Class ReportViewerToExcel
         MyReportConn.ServerName = CFDataSource
         MyReportConn.DatabaseName = CFDatabase
         MyReportConn.UserID = CFUser
-        MyReportConn.Password = "<DB_PASSWORD>"
-        If CFDataSource = "dbserver.example" Then
-            MyReportConn.Password = "<DB_PASSWORD_2>"
-        End If
+        MyReportConn.Password = CFPasswd
 
         MyReportConn.Type = ConnectionInfoType.CRQE
 

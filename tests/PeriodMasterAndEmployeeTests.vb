@@ -185,7 +185,8 @@ Public Class PeriodMasterAndEmployeeTests
             f.btnViewReport.PerformClick()
             Assert.Same(f.XtraTabPage2, f.XtraTabControl1.SelectedTabPage)
             Dim viewer = f.ReportViewerMini1.CrystalReportViewer1
-            Assert.IsType(Of PED01_Report)(viewer.ReportSource)
+            Dim report = Assert.IsType(Of PED01_Report)(viewer.ReportSource)
+            Assert.Equal("renvalin", report.Database.Tables.First().LogOnInfo.ConnectionInfo.Password)
             Assert.Contains("Parameter PCODE = W6T5", CType(viewer.Controls(0), ListBox).Items.Cast(Of String))
             f.Close()
         End Using
